@@ -156,7 +156,7 @@ Partial Class Configuration_Control
         '
         Me.os_AutomaticDownloadInterval.BackColor = System.Drawing.Color.Transparent
         Me.os_AutomaticDownloadInterval.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_AutomaticDownloadInterval.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_AutomaticDownloadInterval.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_AutomaticDownloadInterval.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_AutomaticDownloadInterval.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_AutomaticDownloadInterval.IndentHeight = 6
@@ -221,7 +221,7 @@ Partial Class Configuration_Control
         '
         Me.os_CAVOKCloudGeneration.BackColor = System.Drawing.Color.Transparent
         Me.os_CAVOKCloudGeneration.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_CAVOKCloudGeneration.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_CAVOKCloudGeneration.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_CAVOKCloudGeneration.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_CAVOKCloudGeneration.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_CAVOKCloudGeneration.IndentHeight = 6
@@ -312,7 +312,7 @@ Partial Class Configuration_Control
         '
         Me.os_NoDataCloudGeneration.BackColor = System.Drawing.Color.Transparent
         Me.os_NoDataCloudGeneration.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_NoDataCloudGeneration.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_NoDataCloudGeneration.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_NoDataCloudGeneration.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_NoDataCloudGeneration.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_NoDataCloudGeneration.IndentHeight = 6
@@ -379,7 +379,7 @@ Partial Class Configuration_Control
         '
         Me.os_CirrusCloudGeneration.BackColor = System.Drawing.Color.Transparent
         Me.os_CirrusCloudGeneration.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_CirrusCloudGeneration.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_CirrusCloudGeneration.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_CirrusCloudGeneration.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_CirrusCloudGeneration.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_CirrusCloudGeneration.IndentHeight = 6
@@ -445,7 +445,7 @@ Partial Class Configuration_Control
         '
         Me.os_MaximumCloudLayers.BackColor = System.Drawing.Color.Transparent
         Me.os_MaximumCloudLayers.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_MaximumCloudLayers.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_MaximumCloudLayers.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_MaximumCloudLayers.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_MaximumCloudLayers.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_MaximumCloudLayers.IndentHeight = 6
@@ -512,7 +512,7 @@ Partial Class Configuration_Control
         '
         Me.os_MinimumCloudTurbulence.BackColor = System.Drawing.Color.Transparent
         Me.os_MinimumCloudTurbulence.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_MinimumCloudTurbulence.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_MinimumCloudTurbulence.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_MinimumCloudTurbulence.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_MinimumCloudTurbulence.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_MinimumCloudTurbulence.IndentHeight = 6
@@ -578,7 +578,7 @@ Partial Class Configuration_Control
         '
         Me.os_MaximumCloudTurbulence.BackColor = System.Drawing.Color.Transparent
         Me.os_MaximumCloudTurbulence.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_MaximumCloudTurbulence.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_MaximumCloudTurbulence.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_MaximumCloudTurbulence.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_MaximumCloudTurbulence.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_MaximumCloudTurbulence.IndentHeight = 6
@@ -644,7 +644,7 @@ Partial Class Configuration_Control
         '
         Me.os_MaximumCloudIcing.BackColor = System.Drawing.Color.Transparent
         Me.os_MaximumCloudIcing.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_MaximumCloudIcing.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_MaximumCloudIcing.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_MaximumCloudIcing.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_MaximumCloudIcing.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_MaximumCloudIcing.IndentHeight = 6
@@ -711,7 +711,7 @@ Partial Class Configuration_Control
         '
         Me.os_MinimumCloudIcing.BackColor = System.Drawing.Color.Transparent
         Me.os_MinimumCloudIcing.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_MinimumCloudIcing.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_MinimumCloudIcing.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_MinimumCloudIcing.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_MinimumCloudIcing.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_MinimumCloudIcing.IndentHeight = 6
@@ -778,7 +778,7 @@ Partial Class Configuration_Control
         '
         Me.os_MaximumWindTurbulence.BackColor = System.Drawing.Color.Transparent
         Me.os_MaximumWindTurbulence.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_MaximumWindTurbulence.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_MaximumWindTurbulence.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_MaximumWindTurbulence.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_MaximumWindTurbulence.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_MaximumWindTurbulence.IndentHeight = 6
@@ -844,7 +844,7 @@ Partial Class Configuration_Control
         '
         Me.os_MinimumWindTurbulence.BackColor = System.Drawing.Color.Transparent
         Me.os_MinimumWindTurbulence.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_MinimumWindTurbulence.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_MinimumWindTurbulence.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_MinimumWindTurbulence.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_MinimumWindTurbulence.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_MinimumWindTurbulence.IndentHeight = 6
@@ -910,7 +910,7 @@ Partial Class Configuration_Control
         '
         Me.os_MaximumWindShear.BackColor = System.Drawing.Color.Transparent
         Me.os_MaximumWindShear.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_MaximumWindShear.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_MaximumWindShear.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_MaximumWindShear.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_MaximumWindShear.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_MaximumWindShear.IndentHeight = 6
@@ -977,7 +977,7 @@ Partial Class Configuration_Control
         '
         Me.os_MinimumWindShear.BackColor = System.Drawing.Color.Transparent
         Me.os_MinimumWindShear.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_MinimumWindShear.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_MinimumWindShear.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_MinimumWindShear.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_MinimumWindShear.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_MinimumWindShear.IndentHeight = 6
@@ -1044,7 +1044,7 @@ Partial Class Configuration_Control
         '
         Me.os_MaximumSurfaceWind.BackColor = System.Drawing.Color.Transparent
         Me.os_MaximumSurfaceWind.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_MaximumSurfaceWind.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_MaximumSurfaceWind.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_MaximumSurfaceWind.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_MaximumSurfaceWind.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_MaximumSurfaceWind.IndentHeight = 6
@@ -1232,7 +1232,7 @@ Partial Class Configuration_Control
         '
         Me.os_MaximumUpperVisibility.BackColor = System.Drawing.Color.Transparent
         Me.os_MaximumUpperVisibility.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_MaximumUpperVisibility.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_MaximumUpperVisibility.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_MaximumUpperVisibility.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_MaximumUpperVisibility.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_MaximumUpperVisibility.IndentHeight = 6
@@ -1345,7 +1345,7 @@ Partial Class Configuration_Control
         '
         Me.os_MinimumVisibility.BackColor = System.Drawing.Color.Transparent
         Me.os_MinimumVisibility.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_MinimumVisibility.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_MinimumVisibility.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_MinimumVisibility.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_MinimumVisibility.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_MinimumVisibility.IndentHeight = 6
@@ -1376,7 +1376,7 @@ Partial Class Configuration_Control
         '
         Me.os_MaximumVisibility.BackColor = System.Drawing.Color.Transparent
         Me.os_MaximumVisibility.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_MaximumVisibility.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_MaximumVisibility.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_MaximumVisibility.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_MaximumVisibility.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_MaximumVisibility.IndentHeight = 6
@@ -1553,7 +1553,7 @@ Partial Class Configuration_Control
         '
         Me.os_stratuscloudoccurrence.BackColor = System.Drawing.Color.Transparent
         Me.os_stratuscloudoccurrence.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_stratuscloudoccurrence.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_stratuscloudoccurrence.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_stratuscloudoccurrence.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_stratuscloudoccurrence.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_stratuscloudoccurrence.IndentHeight = 6
@@ -1713,7 +1713,7 @@ Partial Class Configuration_Control
         '
         Me.os_DynamicRateofChange.BackColor = System.Drawing.Color.Transparent
         Me.os_DynamicRateofChange.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_DynamicRateofChange.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_DynamicRateofChange.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_DynamicRateofChange.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_DynamicRateofChange.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_DynamicRateofChange.IndentHeight = 6
@@ -1963,7 +1963,7 @@ Partial Class Configuration_Control
         '
         Me.os_WakeStrength.BackColor = System.Drawing.Color.Transparent
         Me.os_WakeStrength.BorderColor = System.Drawing.SystemColors.ActiveBorder
-        Me.os_WakeStrength.BorderStyle = ZalneNorControls.DraroFenBorderStyle.[Single]
+        Me.os_WakeStrength.BorderStyle = ZalneNorControls.DraroFenBorderStyle.Solid
         Me.os_WakeStrength.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.os_WakeStrength.ForeColor = System.Drawing.Color.FromArgb(CType(CType(123, Byte), Integer), CType(CType(125, Byte), Integer), CType(CType(123, Byte), Integer))
         Me.os_WakeStrength.IndentHeight = 6

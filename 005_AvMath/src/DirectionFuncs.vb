@@ -54,7 +54,7 @@ Public Class DirectionFuncs
             ' the wind comes from, and the guards keep it from 0 to under 360.
             If diru < 0 Then
                 If dirv < 0 Then
-                    dir = Math.Abs(Math.Atan2(-Math.Abs(dirv), -Math.Abs(diru)) * 57.29578 + 180) - 90
+                    dir = Math.Abs(Math.Atan2(-Math.Abs(dirv), -Math.Abs(diru)) * 57.29578 - 180) - 90
                     If dir < 0 Then dir += 360
                     If dir > 359 Then dir -= 360
                     If dir > 179 Then

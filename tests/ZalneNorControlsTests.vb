@@ -55,24 +55,14 @@ Public Class ZalneNorControlsTests
         Assert.Equal(25, bar.Value)
     End Sub
 
-    Private Class ClickedButton
-        Inherits DraroFenButton
-        ' Sends the window the messages a left click gives.
-        Public Sub ClickWithMouse()
-            Dim at As New IntPtr(10 Or (10 << 16))
-            WndProc(Message.Create(Handle, &H201, New IntPtr(1), at))
-            WndProc(Message.Create(Handle, &H202, IntPtr.Zero, at))
-        End Sub
-    End Class
-
     <Fact>
     Public Sub Button_RaisesClick()
-        Using form As New Form, button As New ClickedButton With {.Text = "OK", .Size = New Size(80, 30)}
+        Using form As New Form, button As New DraroFenButton With {.Text = "OK", .Size = New Size(80, 30)}
             form.Controls.Add(button)
             Dim clicks As Integer
             AddHandler button.Click, Sub() clicks += 1
             form.Show()
-            button.ClickWithMouse()
+            UI.ClickOn(button)
             Assert.Equal(1, clicks)
         End Using
     End Sub

@@ -20,6 +20,8 @@ Public Class Logging
     ''' </summary>
     Public Shared LastUpdateTime As Date = Nothing
     Public Shared ilogfile As String
+    ''' <summary>Set by XEngine when started with /DEBUG.</summary>
+    Public Shared debugflag As Boolean
 
     ''' <summary>Subroutine to add message to LogFile</summary>
     ''' <param name="instr">String to log</param>

@@ -392,7 +392,7 @@ Partial Public Class Configuration_Control
       ' so the panel shows the defaults rather than the user's earlier unsaved edits.
       Me.Update_Form()
 
-      Logging.AddMessage("Default Options Loaded!", Logging.CategoryType.General, Nothing)
+      Logging.AddMessage("Default Options Loaded!", Logging.CategoryType.GeneralCategory, Nothing)
 
       'Enable Apply Button
       Me.btn_Apply.Enabled = True
@@ -417,7 +417,7 @@ Partial Public Class Configuration_Control
 
     'Apply the options
     Apply_Action()
-    Logging.AddMessage("Option changes saved!", Logging.CategoryType.General, Nothing)
+    Logging.AddMessage("Option changes saved!", Logging.CategoryType.GeneralCategory, Nothing)
 
     'Disable the Apply button
     Me.btn_Apply.Enabled = False

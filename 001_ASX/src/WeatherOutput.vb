@@ -21,7 +21,7 @@ Public Class WeatherOutput
 
             If FSIO.Connected AndAlso Not WorldData.Weather.PointData Is Nothing Then
 
-                Logging.AddMessage("Sending weather to FSX...", Logging.CategoryType.Weather, Nothing)
+                Logging.AddMessage("Sending weather to FSX...", Logging.CategoryType.WeatherCategory, Nothing)
 
                 Dim Wx As WorldData.Weather.WeatherType
                 Dim MetarString As String
@@ -43,7 +43,7 @@ Public Class WeatherOutput
                 Next
 
                 ' The count is UBound + 1, the number of entries in WithinRange.
-                Logging.AddMessage("Sent " & (UBound(WorldData.Station.ClosestStations.WithinRange) + 1).ToString & " stations", Logging.CategoryType.Weather, Nothing)
+                Logging.AddMessage("Sent " & (UBound(WorldData.Station.ClosestStations.WithinRange) + 1).ToString & " stations", Logging.CategoryType.WeatherCategory, Nothing)
 
             End If
         End If
@@ -125,7 +125,7 @@ Public Class WeatherOutput
 
                     ' Any exception here drops the link and sets ResetWriteFlag. Exit Sub leaves
                     ' LastWriteUpdate unchanged.
-                    Logging.AddMessage("Simconnect Error - Cannot send data: " & ex.Message, Logging.CategoryType.Errors, Nothing)
+                    Logging.AddMessage("Simconnect Error - Cannot send data: " & ex.Message, Logging.CategoryType.ErrorCategory, Nothing)
 
                     FSIO._Disconnect()
                     ASX.ASXEngine.ResetWriteFlag = True
@@ -165,12 +165,12 @@ Public Class WeatherOutput
                     FSData = ICAOID & " 000000Z 00000KT&D305NG 100KM CLR 15/7 Q1013"
 
                     Try
-                        Logging.AddMessage("Cleared via String: " & FSData, Logging.CategoryType.Simconnect, Nothing)
+                        Logging.AddMessage("Cleared via String: " & FSData, Logging.CategoryType.FSWriteCategory, Nothing)
                         Call FSIO.SendMETAR(FSData, seconds)
 
                     Catch ex As Exception
 
-                        Logging.AddMessage("Simconnect Error - Cannot send data...", Logging.CategoryType.Errors, Nothing)
+                        Logging.AddMessage("Simconnect Error - Cannot send data...", Logging.CategoryType.ErrorCategory, Nothing)
 
                         ' Unlike SendStation, this does not set ResetWriteFlag.
                         FSIO._Disconnect()

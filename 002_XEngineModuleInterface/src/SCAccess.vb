@@ -166,35 +166,35 @@ Public Class SCAccess
                         If FSIO.Connected = True Then
                             FSIO.SendMetar(SCQueue(0).StringData1, SCQueue(0).IntData1)
                         End If
-                        Logging.AddMessage("Sent String: " & SCQueue(0).StringData1, Utility.Logging.CategoryType.Module_Related)
+                        Logging.AddMessage("Sent String: " & SCQueue(0).StringData1, Utility.Logging.CategoryType.FSWriteCategory)
                     Case Qtypes.CreateStation
                         If FSIO.Connected = True Then
                             FSIO.CreateStation(SCQueue(0).StringData1, SCQueue(0).StringData2, SCQueue(0).SingleData1, SCQueue(0).SingleData2, SCQueue(0).SingleData3)
                             ' StringData1 must have at least four characters or this throws and
                             ' the item is purged.
-                            Logging.AddMessage("Added station to FSX: " & SCQueue(0).StringData1.substring(0, 4), Utility.Logging.CategoryType.Module_Related)
+                            Logging.AddMessage("Added station to FSX: " & SCQueue(0).StringData1.substring(0, 4), Utility.Logging.CategoryType.FSWriteCategory)
                             WorldData.Station.StationData(SCQueue(0).IntData1).Generated = True
                         End If
                     Case Qtypes.SendMessage
                         If FSIO.connected = True Then
                             FSIO.SendMessage(SCQueue(0).stringdata1)
                         End If
-                        Logging.AddMessage("Sent FSX message: " & SCQueue(0).StringData1, Utility.Logging.CategoryType.Module_Related)
+                        Logging.AddMessage("Sent FSX message: " & SCQueue(0).StringData1, Utility.Logging.CategoryType.FSWriteCategory)
                     Case Qtypes.SetModeCustom
                         If FSIO.Connected = True Then
                             FSIO.SetModeCustom()
                         End If
-                        Logging.AddMessage("Set Mode Custom", Utility.Logging.CategoryType.Module_Related)
+                        Logging.AddMessage("Set Mode Custom", Utility.Logging.CategoryType.FSWriteCategory)
                     Case Qtypes.SetModeGlobal
                         If FSIO.Connected = True Then
                             FSIO.SetModeGlobal()
                         End If
-                        Logging.AddMessage("Set Mode Global", Utility.Logging.CategoryType.Module_Related)
+                        Logging.AddMessage("Set Mode Global", Utility.Logging.CategoryType.FSWriteCategory)
                     Case Qtypes.SetModeServer
                         If FSIO.Connected = True Then
                             FSIO.SetModeServer()
                         End If
-                        Logging.AddMessage("Set Mode Server", Utility.Logging.CategoryType.Module_Related)
+                        Logging.AddMessage("Set Mode Server", Utility.Logging.CategoryType.FSWriteCategory)
                     Case Qtypes.SetDynamicRate
                         ' The Double quotient is rounded to Integer with banker's rounding: 50
                         ' gives 2, 70 gives 4.
@@ -202,7 +202,7 @@ Public Class SCAccess
                         If FSIO.Connected = True Then
                             FSIO.SetDynamicRate(Result)
                         End If
-                        Logging.AddMessage("Set dynamic rate: " & Result.ToString(), Utility.Logging.CategoryType.Module_Related)
+                        Logging.AddMessage("Set dynamic rate: " & Result.ToString(), Utility.Logging.CategoryType.FSWriteCategory)
                     Case Qtypes.SendRotation
                         If FSIO.Connected = True Then
                             FSIO.SendRotation(SCQueue(0).SingleData1)
@@ -222,7 +222,7 @@ Public Class SCAccess
 
                 Dim Message As String = "SC Queue top-item purge: "
                 Message &= "Total Count: " & CType(SCQueue.Count, String)
-                Logging.AddMessage(Message & ex.Message, Utility.Logging.CategoryType.Errors)
+                Logging.AddMessage(Message & ex.Message, Utility.Logging.CategoryType.ErrorCategory)
                 ' A failing head item is dropped instead of retried, so one bad command cannot
                 ' stall the queue.
                 SCQueue.RemoveAt(0)
@@ -269,7 +269,7 @@ Public Class SCAccess
                             SubCount += 1
                         End If
                     Catch ex As Exception
-                        Logging.AddMessage("Problem requesting local aircraft: " & ex.Message, Utility.Logging.CategoryType.Warnings)
+                        Logging.AddMessage("Problem requesting local aircraft: " & ex.Message, Utility.Logging.CategoryType.WarningCategory)
                     End Try
                 End If
 
@@ -281,7 +281,7 @@ Public Class SCAccess
                 ' Receive errors are logged as warnings and the loop carries on.
                 FSIO.Receive()
             Catch ex As Exception
-                Logging.AddMessage("Receive problem: " & ex.Message, Utility.Logging.CategoryType.Warnings)
+                Logging.AddMessage("Receive problem: " & ex.Message, Utility.Logging.CategoryType.WarningCategory)
             End Try
 
 

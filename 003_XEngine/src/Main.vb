@@ -96,7 +96,7 @@ Public Class Main
                     ' lands in the Catch, and the file is skipped.
                     handle = System.Activator.CreateInstanceFrom(mModuleName, mTempString)
                     mModuleInst = handle.Unwrap()
-                    Utility.Logging.AddMessage("Module Found: " & mModuleName, Logging.CategoryType.Information)
+                    Utility.Logging.AddMessage("Module Found: " & mModuleName, Logging.CategoryType.GeneralCategory)
                     If (GlobalData.ModuleInstance Is Nothing) Then
                         ReDim Preserve GlobalData.ModuleInstance(0)
                     Else
@@ -110,7 +110,7 @@ Public Class Main
                     ' still grows it from index 0.
                     If GlobalData.ModuleInstance(UBound(GlobalData.ModuleInstance)).LoadModule() = False Then
                         ' Potential error
-                        Utility.Logging.AddMessage("Attempted module load failed...", Logging.CategoryType.Error)
+                        Utility.Logging.AddMessage("Attempted module load failed...", Logging.CategoryType.ErrorCategory)
                         GlobalData.ModuleInstance(UBound(GlobalData.ModuleInstance)) = Nothing     ' Free the instance
                         ' ReDim Preserve just deletes the last element
                         ReDim Preserve GlobalData.ModuleInstance(UBound(GlobalData.ModuleInstance) - 1)
@@ -119,7 +119,7 @@ Public Class Main
                         AddToModuleList(mFileName)
                     End If
                 Catch ex As Exception
-                    Utility.Logging.AddMessage("Error loading module during LoadModule routine: " & ex.Message, Logging.CategoryType.Error)
+                    Utility.Logging.AddMessage("Error loading module during LoadModule routine: " & ex.Message, Logging.CategoryType.ErrorCategory)
                 End Try
             End If '  If UCase(mModule.Extension) = ".DLL" Then
         Next
@@ -416,8 +416,8 @@ Public Class Main
             mymsgwindow.StartPosition = FormStartPosition.CenterScreen
             mymsgwindow.Message = "We could not properly locate FSX locations.  Limited functionality will be available."
             mymsgwindow.Title = "FSX locations not found"
-            mymsgwindow.ButtonStyle = Utility.Msg.eButtonStyle.eOK
-            mymsgwindow.MessageIcon = Utility.Msg.eMessageIcon.eError
+            mymsgwindow.ButtonStyle = Utility.Msg.eButtonStyle.OkOnly
+            mymsgwindow.MessageIcon = Utility.Msg.eMessageIcon.msgError
             mymsgwindow.ShowDialog()
             mymsgwindow.Close()
             mymsgwindow.Dispose()

@@ -64,8 +64,8 @@ Public Class FilesClass
                 msgform.StartPosition = FormStartPosition.CenterScreen
                 msgform.Message = "We were unable to locate required folders/files.  Please browse to your " & longname & " in the next screen.  If you are running in a networked configuration, select the proper share.  More information about networked configuration is available in the Help documentation."
                 msgform.Title = longname & " Not Found!"
-                msgform.ButtonStyle = Msg.eButtonStyle.Ok
-                msgform.MessageIcon = Msg.eMessageIcon.Exclam
+                msgform.ButtonStyle = Msg.eButtonStyle.OkOnly
+                msgform.MessageIcon = Msg.eMessageIcon.msgExclamation
                 msgform.ShowDialog()
                 msgform.Close()
                 msgform.Dispose()
@@ -267,7 +267,7 @@ Public Class FilesClass
             Dim ipath As String = GetFSPath()
 
             If ipath Is Nothing Or ipath = "NONE" Then
-                Logging.AddMessage("Unable to read in FSX station databases from " & ipath & " - please make sure FSX is installed properly", Logging.CategoryType.Info, Nothing)
+                Logging.AddMessage("Unable to read in FSX station databases from " & ipath & " - please make sure FSX is installed properly", Logging.CategoryType.GeneralCategory, Nothing)
             End If
 
             Dim wxmapfile As String = ipath & "Weather\wxmapping.bin"
@@ -326,7 +326,7 @@ Public Class FilesClass
                         station_name = station_name & Chr(br.ReadByte)
                     Next
                 Catch ex As Exception
-                    Logging.AddMessage("Incomplete data found in FSX wx station listing.. skipping station", Logging.CategoryType.Warning, Nothing)
+                    Logging.AddMessage("Incomplete data found in FSX wx station listing.. skipping station", Logging.CategoryType.WarningCategory, Nothing)
                 End Try
 
                 ' Longitudes stored in the 0-360 range are shifted to negative east/west form,
@@ -353,7 +353,7 @@ Public Class FilesClass
                     ' This counts every accepted record, including three-letter IDs that are not
                     ' stored below, so the logged total can exceed the array length.
                     entire_file += 1
-                    station.StationType = Station.StationTypes.Weather
+                    station.StationType = WorldData.Station.StationTypes.Weather
                     If station.ICAOID.Length = 4 Then
                         stationcount += 1
                         stations(CInt(stationcount)) = station
@@ -372,15 +372,15 @@ Public Class FilesClass
             ' before this point keeps the previous data.
             WorldData.Station.StationData = stations
             WorldData.Station.LastUpdate = Now
-            Logging.AddMessage("Wx Station Database loaded: " & entire_file.ToString & " station(s)", Logging.CategoryType.Info, Nothing)
+            Logging.AddMessage("Wx Station Database loaded: " & entire_file.ToString & " station(s)", Logging.CategoryType.GeneralCategory, Nothing)
             ' Airport data is loaded only once; later reloads of weather stations leave it as is.
             If Station.AirportData Is Nothing Then
                 Station.Populate_Airport_Data()
             End If
 
-            Logging.AddMessage("Airports Database loaded...", Logging.CategoryType.Info, Nothing)
+            Logging.AddMessage("Airports Database loaded...", Logging.CategoryType.GeneralCategory, Nothing)
         Catch ex As Exception
-            Logging.AddMessage("Error loading FSX station database - please make sure FSX is properly installed: " & ex.Message, Logging.CategoryType.Warning, Nothing)
+            Logging.AddMessage("Error loading FSX station database - please make sure FSX is properly installed: " & ex.Message, Logging.CategoryType.WarningCategory, Nothing)
         End Try
     End Sub
 
@@ -393,19 +393,19 @@ Public Class FilesClass
             ' When the list file is absent nothing is copied and the completion message is
             ' skipped.
             If Dir(listfile, FileAttribute.Normal) <> "" Then
-                Logging.AddMessage("Backing up FS Station Database Listfile to FSX's \Weather\Backup folder", Logging.CategoryType.Info, Nothing)
+                Logging.AddMessage("Backing up FS Station Database Listfile to FSX's \Weather\Backup folder", Logging.CategoryType.GeneralCategory, Nothing)
                 ' Creates the Backup folder on first use so the copy below has a target.
                 If Dir(fspath & "Weather\Backup", FileAttribute.Directory) = "" Then
                     MkDir(fspath & "Weather\Backup")
                 End If
                 FileCopy(listfile, fspath & "Weather\Backup\wxstationlist.bin")
             Else
-                Logging.AddMessage("Unable to find FSX station list file for backup: " & fsaddondatapath, Logging.CategoryType.Info, Nothing)
+                Logging.AddMessage("Unable to find FSX station list file for backup: " & fsaddondatapath, Logging.CategoryType.GeneralCategory, Nothing)
                 Exit Sub
             End If
-            Logging.AddMessage("FSX station database backup complete", Logging.CategoryType.Info, Nothing)
+            Logging.AddMessage("FSX station database backup complete", Logging.CategoryType.GeneralCategory, Nothing)
         Catch ex As Exception
-            Logging.AddMessage("Error during FS station database backup: " & ex.Message, Logging.CategoryType.Info, Nothing)
+            Logging.AddMessage("Error during FS station database backup: " & ex.Message, Logging.CategoryType.GeneralCategory, Nothing)
         End Try
 
     End Sub
@@ -422,11 +422,11 @@ Public Class FilesClass
                 Exit For
             Next
             If launched Then
-                Logging.AddMessage("FSX is running and needs to be restarted to depict wx station database changes!", Logging.CategoryType.Info, Nothing)
+                Logging.AddMessage("FSX is running and needs to be restarted to depict wx station database changes!", Logging.CategoryType.GeneralCategory, Nothing)
                 MsgBox("FSX is running and needs to be restarted to depict wx station database changes.  Please restart FSX now and press OK when ready.", MsgBoxStyle.Exclamation, "FSX needs to be restarted!")
             End If
         Catch ex As Exception
-            Logging.AddMessage("FSX must be restarted if already running to depict wx station database changes!", Logging.CategoryType.Info, Nothing)
+            Logging.AddMessage("FSX must be restarted if already running to depict wx station database changes!", Logging.CategoryType.GeneralCategory, Nothing)
             MsgBox("Your FSX wx station database has been updated.  You need to restart FSX if already running in order to depict these changes.  Press OK to continue when ready.", MsgBoxStyle.Exclamation, "FSX may need to be restarted!")
         End Try
 

@@ -118,7 +118,7 @@ Public Class MainInterface
                 my_simconnect.ReceiveMessage()
             End If
         Catch e As System.Exception
-            Utility.Logging.AddMessage("Problem receiving SimConnect data: " & e.Message, Utility.Logging.CategoryType.Warning, Nothing)
+            Utility.Logging.AddMessage("Problem receiving SimConnect data: " & e.Message, Utility.Logging.CategoryType.WarningCategory, Nothing)
             ' _Disconnect sets my_simconnect to Nothing, so later calls here do nothing until
             ' _Connect runs again.
             _Disconnect()
@@ -212,7 +212,7 @@ Public Class MainInterface
 
         Catch ex As COMException
 
-            Utility.Logging.AddMessage(ex.Message, Utility.Logging.CategoryType.Normal, Nothing)
+            Utility.Logging.AddMessage(ex.Message, Utility.Logging.CategoryType.GeneralCategory, Nothing)
 
         End Try
     End Sub
@@ -269,15 +269,15 @@ Public Class MainInterface
         ' my_simconnect is set but Connected is still False until the first Receive processes the
         ' open message.
         Connected = True
-        Utility.Logging.AddMessage("Connected to FSX", Utility.Logging.CategoryType.Normal, Nothing)
+        Utility.Logging.AddMessage("Connected to FSX", Utility.Logging.CategoryType.GeneralCategory, Nothing)
     End Sub
 
     Private Sub simconnect_OnRecvQuit(ByVal sender As SimConnect, ByVal data As SIMCONNECT_RECV)
         _Disconnect()
-        Utility.Logging.AddMessage("FSX has exited", Utility.Logging.CategoryType.Normal, Nothing)
+        Utility.Logging.AddMessage("FSX has exited", Utility.Logging.CategoryType.GeneralCategory, Nothing)
     End Sub
     Private Sub simconnect_OnRecvException(ByVal sender As SimConnect, ByVal data As SIMCONNECT_RECV_EXCEPTION)
-        Utility.Logging.AddMessage("Exception received: " & data.dwException, Utility.Logging.CategoryType.Normal, Nothing)
+        Utility.Logging.AddMessage("Exception received: " & data.dwException, Utility.Logging.CategoryType.GeneralCategory, Nothing)
     End Sub
 
     Private Sub simconnect_OnRecvSimobjectDataType(ByVal sender As SimConnect, ByVal data As SIMCONNECT_RECV_SIMOBJECT_DATA_BYTYPE)
@@ -352,7 +352,7 @@ Public Class MainInterface
 
         Select Case CType(data.dwRequestID, DATA_REQUESTS)
             Case DATA_REQUESTS.REQUEST_WEATHER
-                Utility.Logging.AddMessage("Wx Observation Received: " & data.szMetar, Utility.Logging.CategoryType.Debugging, Nothing)
+                Utility.Logging.AddMessage("Wx Observation Received: " & data.szMetar, Utility.Logging.CategoryType.WeatherDebugCategory, Nothing)
                 FSWxObs = data.szMetar
         End Select
 
@@ -380,11 +380,11 @@ Public Class MainInterface
                 SendMessage("ASX is connected!")
             Catch ex As System.Exception
 
-                If Not quiet Then Utility.Logging.AddMessage("Unable to connect to FSX", Utility.Logging.CategoryType.Normal, Nothing)
+                If Not quiet Then Utility.Logging.AddMessage("Unable to connect to FSX", Utility.Logging.CategoryType.GeneralCategory, Nothing)
 
             End Try
         Else
-            If Not quiet Then Utility.Logging.AddMessage("FSX already connected", Utility.Logging.CategoryType.Normal, Nothing)
+            If Not quiet Then Utility.Logging.AddMessage("FSX already connected", Utility.Logging.CategoryType.GeneralCategory, Nothing)
         End If
 
     End Sub
@@ -407,7 +407,7 @@ Public Class MainInterface
             End Try
             my_simconnect = Nothing
             Connected = False
-            Utility.Logging.AddMessage("FSX connection closed", Utility.Logging.CategoryType.Normal, Nothing)
+            Utility.Logging.AddMessage("FSX connection closed", Utility.Logging.CategoryType.GeneralCategory, Nothing)
             ' Set on every disconnect, including when the simulator quits or Receive fails.
             ResetVirtual = True
         End If
@@ -419,9 +419,9 @@ Public Class MainInterface
         If (Not szMETAR Is Nothing And Not my_simconnect Is Nothing) Then
             my_simconnect.WeatherSetObservation(Seconds, szMETAR)
         ElseIf my_simconnect Is Nothing Then
-            Utility.Logging.AddMessage("Unable to send METAR String to FS because FS is not connected", Utility.Logging.CategoryType.Normal, Nothing)
+            Utility.Logging.AddMessage("Unable to send METAR String to FS because FS is not connected", Utility.Logging.CategoryType.GeneralCategory, Nothing)
         Else
-            Utility.Logging.AddMessage("No METAR to send - Enter a METAR string to the left before sending", Utility.Logging.CategoryType.Normal, Nothing)
+            Utility.Logging.AddMessage("No METAR to send - Enter a METAR string to the left before sending", Utility.Logging.CategoryType.GeneralCategory, Nothing)
         End If
     End Sub
 
@@ -430,7 +430,7 @@ Public Class MainInterface
 
         If (Not ICAO Is Nothing And Not my_simconnect Is Nothing) Then
             my_simconnect.WeatherRequestObservationAtStation(DATA_REQUESTS.REQUEST_WEATHER, ICAO)
-            Utility.Logging.AddMessage("Requested Weather Observation: " & ICAO, Utility.Logging.CategoryType.Debugging, Nothing)
+            Utility.Logging.AddMessage("Requested Weather Observation: " & ICAO, Utility.Logging.CategoryType.WeatherDebugCategory, Nothing)
             ' Cleared so the polling thread waits for this request's reply. The handler sets it
             ' again when REQUEST_WEATHER arrives through Receive.
             FSWxObs = Nothing
@@ -449,7 +449,7 @@ Public Class MainInterface
         Do While (FSWxObs Is Nothing)
             If ctr >= 25 Then
                 FSWxObs = "Timeout waiting for weather observation"
-                Utility.Logging.AddMessage("Timeout waiting for weather observation", Utility.Logging.CategoryType.Debugging, Nothing)
+                Utility.Logging.AddMessage("Timeout waiting for weather observation", Utility.Logging.CategoryType.WeatherDebugCategory, Nothing)
             End If
             Threading.Thread.Sleep(200)
             ctr += 1
@@ -497,7 +497,7 @@ Public Class MainInterface
             Next
         End If
 
-        Utility.Logging.AddMessage("FS weather initialized and cleared...", Utility.Logging.CategoryType.Weather, Nothing)
+        Utility.Logging.AddMessage("FS weather initialized and cleared...", Utility.Logging.CategoryType.WeatherCategory, Nothing)
     End Sub
 
     Public Sub SetModeCustom()

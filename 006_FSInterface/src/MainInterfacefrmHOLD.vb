@@ -118,7 +118,7 @@ Public Class MainInterfacefrmHOLD
         Try
             If my_simconnect IsNot Nothing Then my_simconnect.ReceiveMessage()
         Catch ex As Exception
-            AddMessage("Problem receiving SimConnect data: " & ex.Message, CategoryType.Error, Nothing)
+            AddMessage("Problem receiving SimConnect data: " & ex.Message, CategoryType.ErrorCategory, Nothing)
             ' Any receive failure drops the connection; the timer then reconnects.
             _Disconnect()
         End Try
@@ -187,7 +187,7 @@ Public Class MainInterfacefrmHOLD
         Catch ex As COMException
             ' Only COM errors are caught here. Other exceptions reach _Connect, which reports them
             ' as a failed connect.
-            AddMessage(ex.Message, CategoryType.Info, Nothing)
+            AddMessage(ex.Message, CategoryType.GeneralCategory, Nothing)
         End Try
 
     End Sub
@@ -243,14 +243,14 @@ Public Class MainInterfacefrmHOLD
         ' built. Until then the timer sees False, while _Connect finds my_simconnect set and does
         ' nothing.
         Connected = True
-        AddMessage("Connected to FSX", CategoryType.Info, Nothing)
+        AddMessage("Connected to FSX", CategoryType.GeneralCategory, Nothing)
     End Sub
     Private Sub simconnect_OnRecvQuit(ByVal sender As SimConnect, ByVal data As SIMCONNECT_RECV)
         _Disconnect()
-        AddMessage("FSX has exited", CategoryType.Info, Nothing)
+        AddMessage("FSX has exited", CategoryType.GeneralCategory, Nothing)
     End Sub
     Private Sub simconnect_OnRecvException(ByVal sender As SimConnect, ByVal data As SIMCONNECT_RECV_EXCEPTION)
-        AddMessage("Exception received: " & data.dwException, CategoryType.Info, Nothing)
+        AddMessage("Exception received: " & data.dwException, CategoryType.GeneralCategory, Nothing)
     End Sub
 
 #Region "Request and Receive FS Data"
@@ -336,7 +336,7 @@ Public Class MainInterfacefrmHOLD
         Dim xx As DATA_REQUESTS = CType(data.dwRequestID, DATA_REQUESTS)
         Select Case xx
             Case DATA_REQUESTS.REQUEST_WEATHER
-                AddMessage("Wx Observation Received: " & data.szMetar, CategoryType.Debug, Nothing)
+                AddMessage("Wx Observation Received: " & data.szMetar, CategoryType.WeatherDebugCategory, Nothing)
                 FSWxObs = data.szMetar
         End Select
     End Sub
@@ -359,10 +359,10 @@ Public Class MainInterfacefrmHOLD
                 ' check.
                 SendMessage("ASX is connected!")
             Catch ex As Exception
-                If quiet = False Then AddMessage("Unable to connect to FSX", CategoryType.Info, Nothing)
+                If quiet = False Then AddMessage("Unable to connect to FSX", CategoryType.GeneralCategory, Nothing)
             End Try
         Else
-            If quiet = False Then AddMessage("FSX already connected", CategoryType.Info, Nothing)
+            If quiet = False Then AddMessage("FSX already connected", CategoryType.GeneralCategory, Nothing)
         End If
 
     End Sub
@@ -386,7 +386,7 @@ Public Class MainInterfacefrmHOLD
             ' Cleared even if Dispose failed, so the next _Connect builds a new connection.
             my_simconnect = Nothing
             Connected = False
-            AddMessage("FSX connection closed", CategoryType.Info, Nothing)
+            AddMessage("FSX connection closed", CategoryType.GeneralCategory, Nothing)
             ' Signals callers that the connection was lost and their state needs resetting.
             ResetVirtual = True
         End If
@@ -415,8 +415,8 @@ Public Class MainInterfacefrmHOLD
         If szMETAR IsNot Nothing And my_simconnect IsNot Nothing Then
             my_simconnect.WeatherSetObservation(CType(Seconds, UInt32), CType(szMETAR, String))
         ElseIf my_simconnect Is Nothing Then
-            AddMessage("Unable to send METAR String to FS because FS is not connected", CategoryType.Info, Nothing)
-        Else : AddMessage("No METAR to send - Enter a METAR string to the left before sending", CategoryType.Info, Nothing)
+            AddMessage("Unable to send METAR String to FS because FS is not connected", CategoryType.GeneralCategory, Nothing)
+        Else : AddMessage("No METAR to send - Enter a METAR string to the left before sending", CategoryType.GeneralCategory, Nothing)
         End If
 
     End Sub
@@ -426,7 +426,7 @@ Public Class MainInterfacefrmHOLD
         Dim WxObs As String = Nothing
         If ICAO IsNot Nothing And my_simconnect IsNot Nothing Then
             my_simconnect.WeatherRequestObservationAtStation(DATA_REQUESTS.REQUEST_WEATHER, ICAO)
-            AddMessage("Requested Weather Observation: " & ICAO, CategoryType.Debug, Nothing)
+            AddMessage("Requested Weather Observation: " & ICAO, CategoryType.WeatherDebugCategory, Nothing)
             ' Cleared so the polling thread waits for the reply to this request instead of ending
             ' on an earlier observation.
             FSWxObs = Nothing
@@ -446,7 +446,7 @@ Public Class MainInterfacefrmHOLD
             ' value, which ends the loop, so readers must tell it apart from a METAR.
             If iCount >= 25 Then 'too long 5 sec
                 FSWxObs = "Timeout waiting for weather observation"
-                AddMessage("Timeout waiting for weather observation", CategoryType.Debug, Nothing)
+                AddMessage("Timeout waiting for weather observation", CategoryType.WeatherDebugCategory, Nothing)
             End If
             Threading.Thread.Sleep(200)
             iCount += 1
@@ -499,7 +499,7 @@ Public Class MainInterfacefrmHOLD
                 Threading.Thread.Sleep(200) 'short delay between station commands
             Next
         End If
-        AddMessage("FS weather initialized and cleared...", CategoryType.Ack, Nothing)
+        AddMessage("FS weather initialized and cleared...", CategoryType.GeneralCategory, Nothing)
 
     End Sub
 

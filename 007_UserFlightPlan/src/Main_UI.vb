@@ -204,8 +204,8 @@ Public Class Main_UI
             Dim Msg = New Utility.Msg()
             Msg.Message = "Please choose a proper Departure ICAO ID"
             Msg.Title = "Departure ID not found"
-            Msg.ButtonStyle = Utility.Msg.eButtonStyle.OK
-            Msg.MessageIcon = Utility.Msg.eMessageIcon.Caution
+            Msg.ButtonStyle = Utility.Msg.eButtonStyle.OkOnly
+            Msg.MessageIcon = Utility.Msg.eMessageIcon.msgExclamation
 
             Msg.ShowDialog()
             Exit Sub
@@ -214,8 +214,8 @@ Public Class Main_UI
             Dim Msg = New Utility.Msg()
             Msg.Message = "Please choose a proper Destination ICAO ID"
             Msg.Title = "Destination ID not found"
-            Msg.ButtonStyle = Utility.Msg.eButtonStyle.OK
-            Msg.MessageIcon = Utility.Msg.eMessageIcon.Caution
+            Msg.ButtonStyle = Utility.Msg.eButtonStyle.OkOnly
+            Msg.MessageIcon = Utility.Msg.eMessageIcon.msgExclamation
 
             Msg.ShowDialog()
             Exit Sub

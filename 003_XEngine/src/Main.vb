@@ -195,6 +195,8 @@ Public Class Main
 
         GetScaleValue()
 
+        GlobalData.StraightToModuleNumber = myStraightToModuleNumber
+
         ' Lower the main thread priority
         Thread.CurrentThread.Priority = ThreadPriority.BelowNormal
 

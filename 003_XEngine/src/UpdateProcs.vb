@@ -37,7 +37,7 @@ Public Class UpdateProcs
         If GlobalData.FSIO Is Nothing Then Exit Sub
         If Not GlobalData.FSIO.Connected Then
             SCAccess.Add_To_Queue(New SCAccess.SCQueueStruct With _
-            {.QType = SCAccess.Qtypes.Default_Values}, False)
+            {.QType = SCAccess.Qtypes.Open}, False)
             ' Blocks the calling thread for one second after queueing.
             Threading.Thread.Sleep(1000)
         End If

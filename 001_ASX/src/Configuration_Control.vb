@@ -193,65 +193,65 @@ Partial Public Class Configuration_Control
   ''' suffix as Update_Form. This keeps the label text identical whether it was set by loading or
   ''' by dragging.
   ''' </summary>
-  Private Sub os_AutomaticDownloadInterval_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_AutomaticDownloadInterval_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_AutomaticDownloadInterval.ValueChanged
 
     Me.ol_AutomaticDownloadInterval.Text = Me.os_AutomaticDownloadInterval.Value.ToString + " minutes"
     Reset_Apply()
   End Sub
-  Private Sub os_WakeStrength_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_WakeStrength_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_WakeStrength.ValueChanged
 
     Me.ol_WakeStrength.Text = Me.os_WakeStrength.Value.ToString + " %"
     Reset_Apply()
   End Sub
-  Private Sub os_CAVOKCloudGeneration_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_CAVOKCloudGeneration_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_CAVOKCloudGeneration.ValueChanged
 
     Me.ol_CAVOKCloudGeneration.Text = Me.os_CAVOKCloudGeneration.Value.ToString + " %"
     Reset_Apply()
   End Sub
-  Private Sub os_NoDataCloudGeneration_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_NoDataCloudGeneration_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_NoDataCloudGeneration.ValueChanged
 
     Me.ol_NoDataCloudGeneration.Text = Me.os_NoDataCloudGeneration.Value.ToString + " %"
     Reset_Apply()
   End Sub
-  Private Sub os_CirrusCloudGeneration_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_CirrusCloudGeneration_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_CirrusCloudGeneration.ValueChanged
 
     Me.ol_CirrusCloudGeneration.Text = Me.os_CirrusCloudGeneration.Value.ToString + " %"
     Reset_Apply()
   End Sub
-  Private Sub os_stratuscloudoccurrence_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_stratuscloudoccurrence_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_stratuscloudoccurrence.ValueChanged
 
     Me.ol_stratuscloudoccurrence.Text = Me.os_stratuscloudoccurrence.Value.ToString + " %"
     Reset_Apply()
   End Sub
 
-  Private Sub os_MaximumCloudLayers_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_MaximumCloudLayers_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_MaximumCloudLayers.ValueChanged
 
     Me.ol_MaximumCloudLayers.Text = Me.os_MaximumCloudLayers.Value.ToString
     Reset_Apply()
 
   End Sub
 
-  Private Sub os_MinimumCloudTurbulence_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_MinimumCloudTurbulence_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_MinimumCloudTurbulence.ValueChanged
 
     Me.ol_MinimumCloudTurbulence.Text = Me.os_MinimumCloudTurbulence.Value.ToString + " %"
     Reset_Apply()
 
   End Sub
 
-  Private Sub os_MaximumCloudTurbulence_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_MaximumCloudTurbulence_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_MaximumCloudTurbulence.ValueChanged
 
     Me.ol_MaximumCloudTurbulence.Text = Me.os_MaximumCloudTurbulence.Value.ToString + " %"
     Reset_Apply()
 
   End Sub
 
-  Private Sub os_MinimumCloudIcing_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_MinimumCloudIcing_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_MinimumCloudIcing.ValueChanged
     Me.ol_MinimumCloudIcing.Text = Me.os_MinimumCloudIcing.Value.ToString + " %"
     Reset_Apply()
 
   End Sub
 
-  Private Sub os_MaximumCloudIcing_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_MaximumCloudIcing_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_MaximumCloudIcing.ValueChanged
 
     Me.ol_MaximumCloudIcing.Text = Me.os_MaximumCloudIcing.Value.ToString + " %"
     Reset_Apply()
@@ -259,61 +259,61 @@ Partial Public Class Configuration_Control
   End Sub
 
   'Handle action to maximim surface wind speed
-  Private Sub os_MaximumSurfaceWind_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_MaximumSurfaceWind_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_MaximumSurfaceWind.ValueChanged
     Me.ol_MaximumSurfaceWind.Text = Me.os_MaximumSurfaceWind.Value.ToString + " KT"
     Reset_Apply()
   End Sub
 
-  Private Sub os_MinimumWindTurbulence_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_MinimumWindTurbulence_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_MinimumWindTurbulence.ValueChanged
 
     Me.ol_MinimumWindTurbulence.Text = Me.os_MinimumWindTurbulence.Value.ToString + " %"
     Reset_Apply()
 
   End Sub
 
-  Private Sub os_MaximumWindTurbulence_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_MaximumWindTurbulence_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_MaximumWindTurbulence.ValueChanged
 
     Me.ol_MaximumWindTurbulence.Text = Me.os_MaximumWindTurbulence.Value.ToString + " %"
     Reset_Apply()
 
   End Sub
 
-  Private Sub os_MinimumWindShear_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_MinimumWindShear_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_MinimumWindShear.ValueChanged
 
     Me.ol_MinimumWindShear.Text = Me.os_MinimumWindShear.Value.ToString + " %"
     Reset_Apply()
 
   End Sub
 
-  Private Sub os_MaximumWindShear_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_MaximumWindShear_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_MaximumWindShear.ValueChanged
 
     Me.ol_MaximumWindShear.Text = Me.os_MaximumWindShear.Value.ToString + " %"
     Reset_Apply()
 
   End Sub
 
-  Private Sub os_MinimumVisibility_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_MinimumVisibility_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_MinimumVisibility.ValueChanged
 
     Me.ol_MinimumVisibility.Text = Me.os_MinimumVisibility.Value.ToString + " SM"
     Reset_Apply()
 
   End Sub
 
-  Private Sub os_MaximumWVisibility_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_MaximumWVisibility_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_MaximumVisibility.ValueChanged
 
     Me.ol_MaximumVisibility.Text = Me.os_MaximumVisibility.Value.ToString + " SM"
     Reset_Apply()
 
   End Sub
 
-  Private Sub os_MaximumUpperVisibility_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_MaximumUpperVisibility_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_MaximumUpperVisibility.ValueChanged
 
     Me.ol_MaximumUpperVisibility.Text = Me.os_MaximumUpperVisibility.Value.ToString + " SM"
     Reset_Apply()
 
   End Sub
 
-  Private Sub os_DynamicRateofChange_Changed(ByVal sender As Object, ByVal value As Decimal)
+  Private Sub os_DynamicRateofChange_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_DynamicRateofChange.ValueChanged
 
     Me.ol_DynamicRateofChange.Text = Me.os_DynamicRateofChange.Value.ToString + " %"
     Reset_Apply()
@@ -327,7 +327,7 @@ Partial Public Class Configuration_Control
   ''' <summary>
   ''' Checkbox changes have no label to update and only mark the settings as pending.
   ''' </summary>
-  Private Sub oc_AutomaticWeatherDownloads_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub oc_AutomaticWeatherDownloads_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles oc_AutomaticWeatherDownloads.CheckedChanged
     Reset_Apply()
   End Sub
 
@@ -349,7 +349,7 @@ Partial Public Class Configuration_Control
   ''' Replaces the active ASX.cfg with a copy of DefaultOptions.cfg, then reloads and redisplays
   ''' the options. If DefaultOptions.cfg is missing, nothing happens and nothing is logged.
   ''' </summary>
-  Private Sub Btn_LoadDefaultOptions_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub Btn_LoadDefaultOptions_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn_LoadDefaultOptions.Click
 
 
     Dim originOption_Filepath As String
@@ -404,7 +404,7 @@ Partial Public Class Configuration_Control
   ''' <summary>
   ''' Discards unsaved edits by reloading from the saved options and redisplaying them.
   ''' </summary>
-  Private Sub btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Cancel.Click
     ASXEngine.ASXOptions.LoadOptions()
     Me.Update_Form()
   End Sub
@@ -413,7 +413,7 @@ Partial Public Class Configuration_Control
   ''' The order matters: the options are stored and saved first, then Apply is disabled, then the
   ''' weather is refreshed so the refresh runs after the new values are saved.
   ''' </summary>
-  Private Sub btn_Apply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub btn_Apply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Apply.Click
 
     'Apply the options
     Apply_Action()
@@ -429,35 +429,35 @@ Partial Public Class Configuration_Control
 
 #End Region
 
-  Private Sub oc_SkyScapeStratus_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub oc_SkyScapeStratus_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles oc_SkyScapeStratus.CheckedChanged
     Reset_Apply()
   End Sub
 
-  Private Sub oc_EnableSkyScapeMode_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub oc_EnableSkyScapeMode_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles oc_EnableSkyScapeMode.CheckedChanged
     Reset_Apply()
   End Sub
 
-  Private Sub oc_EnhanceRouteCoverage_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub oc_EnhanceRouteCoverage_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles oc_EnhanceRouteCoverage.CheckedChanged
     Reset_Apply()
   End Sub
 
-  Private Sub oc_CreateVirtualStations_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub oc_CreateVirtualStations_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles oc_CreateVirtualStations.CheckedChanged
     Reset_Apply()
   End Sub
 
-  Private Sub oc_DepictHurricanes_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub oc_DepictHurricanes_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles oc_DepictHurricanes.CheckedChanged
     Reset_Apply()
   End Sub
 
-  Private Sub oc_VATSIMoption_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub oc_VATSIMoption_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles oc_VATSIMoption.CheckedChanged
     Reset_Apply()
   End Sub
 
-  Private Sub oc_ForceHighPriority_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub oc_ForceHighPriority_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles oc_ForceHighPriority.CheckedChanged
     Reset_Apply()
   End Sub
 
-  Private Sub oc_DisableWindsAloft_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub oc_DisableWindsAloft_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles oc_DisableWindsAloft.CheckedChanged
     Reset_Apply()
   End Sub
 
@@ -483,7 +483,7 @@ Partial Public Class Configuration_Control
   ''' WinForms raises this event only for a ToolTip with OwnerDraw set. Background, border and
   ''' text are drawn in that order so the text ends up on top.
   ''' </summary>
-  Private Sub ToolTip1_Draw(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawToolTipEventArgs)
+  Private Sub ToolTip1_Draw(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawToolTipEventArgs) Handles ToolTip1.Draw
     e.DrawBackground()
     e.DrawBorder()
     e.DrawText()

@@ -118,7 +118,7 @@ Public Class WeatherOutput
                             ' "ABCD ..." becomes "GLOB ...".
                             FSXData = "GLOB" & FSXData.Substring(4)
                         End If
-                        XEngine_Module_Interface.SCAccess.Add_To_Queue(New SCQueueStruct With {.QType = Qtypes.WriteString, .StringData1 = FSXData, .IntData1 = seconds}, SendPriority)
+                        XEngine_Module_Interface.SCAccess.Add_To_Queue(New SCQueueStruct With {.QType = Qtypes.WriteWx, .StringData1 = FSXData, .IntData1 = seconds}, SendPriority)
 
                     End If
                 Catch ex As Exception

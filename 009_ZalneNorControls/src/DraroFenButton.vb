@@ -9,8 +9,11 @@ Public Class DraroFenButton
         None
     End Enum
 
+    ''' <summary>The designers name the 16-pixel size three ways.</summary>
     Public Enum IconSizes
         Small16x16
+        Size16 = Small16x16
+        Size16x16 = Small16x16
         S24X24
         Large
     End Enum

@@ -121,7 +121,7 @@ Public Class Station
     End Function
 
     ''' <summary>Great-circle distance in nautical miles (haversine, earth radius 3440.065 nm).</summary>
-    Private Shared Function DistanceNM(ByVal lat1 As Double, ByVal lon1 As Double, ByVal lat2 As Double, ByVal lon2 As Double) As Double
+    Public Shared Function DistanceNM(ByVal lat1 As Double, ByVal lon1 As Double, ByVal lat2 As Double, ByVal lon2 As Double) As Double
         Dim toRad As Double = Math.PI / 180
         Dim dLat = (lat2 - lat1) * toRad, dLon = (lon2 - lon1) * toRad
         Dim a = Math.Sin(dLat / 2) ^ 2 + Math.Cos(lat1 * toRad) * Math.Cos(lat2 * toRad) * Math.Sin(dLon / 2) ^ 2

@@ -7,7 +7,8 @@ Public Class Weather
     Public Structure CloudLayer
         ''' <summary>FEW, SCT, BKN, OVC or VV.</summary>
         Dim Coverage As String
-        Dim BaseFeet As Integer
+        ''' <summary>Above sea level, so that a layer can be placed over any station.</summary>
+        Dim BaseFeetMSL As Integer
     End Structure
 
     Public Structure WeatherType

@@ -70,13 +70,21 @@ Public Class FilesClassPathTests
         Assert.Equal(fs & "\", FilesClass.GetFSPrivateDataPath)
         Assert.Equal("/plans\", FilesClass.GetFSMyDocumentsPath)
 
-        Stand.SetValue(Stand.XEngineKey, "FSPath", Nothing)
-        Stand.SetValue(Stand.XEngineKey, "AppDataPath", "")
-        Assert.Null(FilesClass.GetFSPath)
-        Assert.Null(FilesClass.GetFSPrivateDataPath)
-        Stand.SetValue(Stand.XEngineKey, "FSPath", "")
-        Assert.Null(FilesClass.GetFSPath)
-        Stand.SetValue(Stand.XEngineKey, "LastPlanPath", Nothing)
+        ' Absent or empty, with no simulator install recorded in HKLM and none in application data.
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", fs)
+        Dim setupKey = "Software\Microsoft\microsoft games\flight simulator\10.0"
+        Dim setupPath = Stand.SetValue(setupKey, "SetupPath", Nothing, Microsoft.Win32.Registry.LocalMachine)
+        Try
+            Stand.SetValue(Stand.XEngineKey, "FSPath", Nothing)
+            Stand.SetValue(Stand.XEngineKey, "AppDataPath", "")
+            Assert.Null(FilesClass.GetFSPath)
+            Assert.Null(FilesClass.GetFSPrivateDataPath)
+            Stand.SetValue(Stand.XEngineKey, "FSPath", "")
+            Assert.Null(FilesClass.GetFSPath)
+        Finally
+            Stand.SetValue(Stand.XEngineKey, "LastPlanPath", Nothing)
+            If setupPath IsNot Nothing Then Stand.SetValue(setupKey, "SetupPath", setupPath, Microsoft.Win32.Registry.LocalMachine)
+        End Try
     End Sub
 End Class
 

@@ -17,12 +17,14 @@ Public Module Stand
         Return folder
     End Function
 
-    ''' <summary>Sets (or with Nothing deletes) a value under HKCU\key.</summary>
-    Public Sub SetValue(ByVal key As String, ByVal name As String, ByVal value As String)
-        Using k = Registry.CurrentUser.CreateSubKey(key)
+    ''' <summary>Sets (or with Nothing deletes) a value under HKCU\key, or under hive\key; returns the value it had.</summary>
+    Public Function SetValue(ByVal key As String, ByVal name As String, ByVal value As String, Optional ByVal hive As RegistryKey = Nothing) As String
+        Using k = If(hive, Registry.CurrentUser).CreateSubKey(key)
+            Dim old = CStr(k.GetValue(name))
             If value Is Nothing Then k.DeleteValue(name, False) Else k.SetValue(name, value)
+            Return old
         End Using
-    End Sub
+    End Function
 
     ''' <summary>Writes a file, making its folder first.</summary>
     Public Sub WriteFile(ByVal filePath As String, ByVal content As Byte())

@@ -42,15 +42,15 @@ Public Class ASXEngine
     ''' </summary>
     Private Sub WeatherLoop()
         Dim lastFetch As Date = Date.MinValue
-        Dim lastRange As Object = Nothing
+        Dim lastRange As String = Nothing
         Do Until GlobalData.ForceShutDown
             Try
                 If CBool(ASXOptions.Item("AutomaticDownloads")) AndAlso Now >= lastFetch.AddMinutes(CInt(ASXOptions.Item("AutomaticDownloadInterval"))) Then
                     lastFetch = Now
-                    lastRange = WorldData.Station.ClosestStations.WithinRange
+                    lastRange = StationsInRange()
                     Synthesis.RefreshWx(True)
-                ElseIf WorldData.Station.ClosestStations.WithinRange IsNot lastRange Then
-                    lastRange = WorldData.Station.ClosestStations.WithinRange
+                ElseIf StationsInRange() <> lastRange Then
+                    lastRange = StationsInRange()
                     WeatherOutput.SendLocalRange()
                 End If
             Catch ex As Exception
@@ -59,4 +59,9 @@ Public Class ASXEngine
             Thread.Sleep(1000)
         Loop
     End Sub
+
+    Private Shared Function StationsInRange() As String
+        Dim inRange = WorldData.Station.ClosestStations.WithinRange
+        Return If(inRange Is Nothing, "", String.Join(",", inRange.Select(Function(s) s.StationDataIndex)))
+    End Function
 End Class

@@ -267,10 +267,10 @@ Class XUninstall_DraroFen
 
             'Trim folder name to DraroFen root
             nStringLoc = InStr(dirName, szDraroFenName, CompareMethod.Text)
-            ' The path is cut just after the first "DraroFen" plus one more character. For
-            ' "C:\DraroFen\ASX\", DraroFen is found at 4 and Mid(1, 8) gives "C:\DraroFen\". If DraroFen is
-            ' absent, the first four characters are used.
-            sTrimName = Mid(dirName, 1, nStringLoc + 4)
+            ' The path is cut just after the first "DraroFen" and the separator that follows it. For
+            ' "C:\DraroFen\ASX\", DraroFen is found at 4 and Mid(1, 12) gives "C:\DraroFen\". If
+            ' DraroFen is absent, the first eight characters are used.
+            sTrimName = Mid(dirName, 1, nStringLoc + Len(szDraroFenName))
 
             'Get the array of folders in DraroFen folder and delete if 0 array count.
             If System.IO.Directory.Exists(sTrimName) Then

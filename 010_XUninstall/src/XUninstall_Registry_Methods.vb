@@ -66,6 +66,9 @@ Friend Class XUninstall_Registry_Methods
             If k IsNot Nothing Then
                 Dim keys() As String = k.GetValueNames
                 GetXEngineModulesCount = keys.Length
+                ' Closed so that a later count, after the key is deleted, finds it gone (Mono's
+                ' registry keeps an open key's values).
+                k.Close()
             End If
 
         Catch ex As Exception

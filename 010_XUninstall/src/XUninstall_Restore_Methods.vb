@@ -23,7 +23,7 @@ Public Class XUninstall_Restore_Methods
                 If fileStringArray IsNot Nothing Then
 
                     For i = 0 To fileStringArray.Length - 1
-                        BackupFileArray = fileStringArray(i).Split("\"c)
+                        BackupFileArray = fileStringArray(i).Split("\"c, "/"c)
                         file = BackupFileArray(BackupFileArray.Length - 1)
                         System.IO.File.Copy(location & "\" & file, destination & "\" & file, True)
                         BackupFileArray = Nothing

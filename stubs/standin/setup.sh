@@ -2,7 +2,8 @@
 # STAND-IN for the installer and the simulator: lays out on this machine what they would have left,
 # so that the suite's programs can run here (under Mono, with MONO_IOMAP=all).
 #   - an install folder made from the build output: $ROOT/DraroFen holds XEngine.exe and its
-#     libraries, WMM.COF, Airports.dat, Modules/ (ASX.dll alone) and ASX/ (DownloadStations.dat)
+#     libraries, WMM.COF, Airports.dat, Modules/ (ASX.DLL alone, in the case XUninstall asks for) and
+#     ASX/ (DownloadStations.dat)
 #   - a simulator folder $ROOT/FSX: weather/wxmapping.BIN written from stations.txt, Gauges/,
 #     SimObjects/ with a few aircraft panels, an fsx.exe placeholder
 #   - the simulator's application-data folder (~/.config/Microsoft/FSX: wxstationlist.BIN, fsx.CFG),
@@ -29,9 +30,9 @@ reg() {
 rm -rf "$ROOT"
 DF="$ROOT/DraroFen"; FS="$ROOT/FSX"; FSDATA="$APPDATA/Microsoft/FSX"
 mkdir -p "$DF/Modules" "$DF/ASX" "$FS/weather" "$FS/Gauges" "$FS/SimObjects/Airplanes" "$FS/SimObjects/Rotorcraft" "$FSDATA" \
-         "$APPDATA/DraroFen/XEngine/ASX"
+         "$APPDATA/DraroFen/XEngine/ASX" "$HOME/Desktop"
 cp -r "$top/003_XEngine/src/bin/Debug/net48/." "$DF/"
-cp "$top/001_ASX/src/bin/Debug/net48/ASX.dll" "$DF/Modules/"
+cp "$top/001_ASX/src/bin/Debug/net48/ASX.dll" "$DF/Modules/ASX.DLL"
 cp -n "$top/001_ASX/src/bin/Debug/net48/"*.dll "$DF/" && rm "$DF/ASX.dll"
 cp "$here/DownloadStations.dat" "$DF/ASX/"
 
@@ -66,7 +67,7 @@ rm -f "$APPDATA/DraroFen/XEngine/ASX/ASX.cfg"
 HKCU="$HOME/.mono/registry/CurrentUser"; HKLM="/etc/mono/registry/LocalMachine"
 rm -rf "$HKCU/software/drarofen"
 reg "$HKCU" 'Software\DraroFen\XEngine' "Install_Path=$(win "$DF")" "FSPath=$(win "$FS")" "AppDataPath=$(win "$FSDATA")"
-reg "$HKCU" 'Software\DraroFen\XEngine\Modules' "ASX=$(win "$DF/Modules/ASX.dll")"
+reg "$HKCU" 'Software\DraroFen\XEngine\Modules' "ASX=$(win "$DF/Modules/ASX.DLL")"
 reg "$HKCU" 'Software\DraroFen\ASX' "Install_Path=$(win "$DF/ASX/")"
 reg "$HKLM" 'Software\Microsoft\Microsoft Games\Flight Simulator\10.0' "SetupPath=$(win "$FS/")"
 echo "Stand-in installation laid out in $ROOT"

@@ -45,12 +45,13 @@ Public Class ASXEngine
         Dim lastRange As String = Nothing
         Do Until GlobalData.ForceShutDown
             Try
+                Dim inRange = StationsInRange()
                 If CBool(ASXOptions.Item("AutomaticDownloads")) AndAlso Now >= lastFetch.AddMinutes(CInt(ASXOptions.Item("AutomaticDownloadInterval"))) Then
                     lastFetch = Now
-                    lastRange = StationsInRange()
+                    lastRange = inRange
                     Synthesis.RefreshWx(True)
-                ElseIf StationsInRange() <> lastRange Then
-                    lastRange = StationsInRange()
+                ElseIf inRange <> lastRange Then
+                    lastRange = inRange
                     WeatherOutput.SendLocalRange()
                 End If
             Catch ex As Exception

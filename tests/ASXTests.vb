@@ -44,6 +44,7 @@ End Class
 Public Class WeatherChainTests
 
     Public Sub New()
+        ASXStand.NewASXFolder()
         Station.StationData = {New Station.StationStruct With {.ICAOID = "KSEA", .Latitude = 47.449F, .Longitude = -122.309F, .ElevationM = 131},
                                New Station.StationStruct With {.ICAOID = "KBFI", .Latitude = 47.53F, .Longitude = -122.302F, .ElevationM = 6},
                                New Station.StationStruct With {.ICAOID = "EGLL", .Latitude = 51.47F, .Longitude = -0.46F, .ElevationM = 25}}
@@ -76,6 +77,10 @@ Public Class WeatherChainTests
         wx = Synthesis.DecodeMETAR("KBFI 151753Z 00000KT 1 1/2SM BR OVC004 12/12 Q1002")
         Assert.Equal(2414, wx.VisibilityM)
         Assert.Equal(420, wx.CloudLayers(0).BaseFeetMSL)
+        ' The observation ends where the trend begins.
+        wx = Synthesis.DecodeMETAR("KSEA 151753Z 18012KT 10SM FEW025 08/04 A2992 TEMPO 2SM -RA OVC010")
+        Assert.Equal(9999, wx.VisibilityM)
+        Assert.Equal({"FEW"}, wx.CloudLayers.Select(Function(c) c.Coverage).ToArray)
 
         Assert.Null(Synthesis.DecodeMETAR("KXXX 151753Z 18010KT 9999 15/05 Q1013").ICAOID)
         Assert.Null(Synthesis.DecodeMETAR("2026/12/15 17:53").ICAOID)
@@ -149,6 +154,20 @@ Public Class WeatherOutputTests
         Station.ClosestStations = Station.ScanClosestStations(47.45F, -122.31F, 6, 12)
         WeatherOutput.SendLocalRange()
         Assert.Equal({"KSEA 000000Z 18010KT&D305NG 9999 CLR 15/05 Q1013", "KBFI 000000Z 18010KT&D305NG 9999 CLR 15/05 Q1013"}, Sent())
+    End Sub
+
+    <Fact>
+    Public Sub RefreshWx_SendsWithinTheOptions_AndQueuesTheDynamicRate()
+        Dim folder = FilesDB.Get_ASX_AppData_Folder().Replace("\", "/")
+        File.WriteAllLines(folder & "metars.txt", {"KSEA 151753Z 18012G22KT 10SM FEW025 BKN045 OVC080 08/04 A2992", "KBFI 151753Z 17008KT 1/2SM OVC030 09/05 A2991"})
+        File.WriteAllLines(folder & "ASX.cfg", {"WeatherURL=" & New Uri(folder & "metars.txt").AbsoluteUri, "MaximumCloudLayers=1", "MaximumSurfaceWindSpeed=10",
+                                                "MinimumVisibilitySM=1", "MaximumVisibilitySM=3", "DynamicRateofChangePercent=70"})
+        ASXEngine.ASXOptions.LoadOptions()
+        Station.ClosestStations = Station.ScanClosestStations(47.45F, -122.31F, 6, 12)
+        Synthesis.RefreshWx(True)
+        SCAccess.Process_Queue()
+        Assert.Equal({"KSEA 151753Z 18010KT&D305NG 4828 FEW025 08/04 Q1013", "KBFI 151753Z 17008KT&D305NG 1609 OVC030 09/05 Q1013"}, Sent())
+        Assert.Contains(File.ReadAllLines(simLog), Function(l) l.EndsWith(" DYNAMICRATE 4"))
     End Sub
 
     <Fact>

@@ -38,13 +38,17 @@ Public Class ASXEngine
     ''' <summary>
     ''' While AutomaticDownloads is on, fetches new reports every AutomaticDownloadInterval minutes
     ''' (each fetch sends the weather); between fetches, sends the weather again whenever XEngine's
-    ''' closest stations change.
+    ''' closest stations change. Each time the link to the simulator comes up, queues the dynamic rate.
     ''' </summary>
     Private Sub WeatherLoop()
         Dim lastFetch As Date = Date.MinValue
         Dim lastRange As String = Nothing
+        Dim linked As Boolean = False
         Do Until GlobalData.ForceShutDown
             Try
+                Dim wasLinked = linked
+                linked = GlobalData.FSIO IsNot Nothing AndAlso GlobalData.FSIO.Connected
+                If linked AndAlso Not wasLinked Then WeatherOutput.SendDynamicRate()
                 Dim inRange = StationsInRange()
                 If CBool(ASXOptions.Item("AutomaticDownloads")) AndAlso Now >= lastFetch.AddMinutes(CInt(ASXOptions.Item("AutomaticDownloadInterval"))) Then
                     lastFetch = Now

@@ -9,9 +9,18 @@ Public Class Encoding
     ''' <summary>
     ''' The report for wx's station: time, surface wind with its 305 m layer (no turbulence, gradual
     ''' shear), visibility in metres, cloud layers with their bases above the station (from the
-    ''' station elevation in metres), temperature/dew point and QNH.
+    ''' station elevation in metres), temperature/dew point and QNH. The options bound what is sent:
+    ''' wind and gust at most MaximumSurfaceWindSpeed knots, the visibility within MinimumVisibilitySM
+    ''' and MaximumVisibilitySM, and no more than MaximumCloudLayers layers, the lowest.
     ''' </summary>
     Public Shared Function EncodeforFSX(ByVal wx As WorldData.Weather.WeatherType, ByVal elevationM As Integer) As String
+        Dim options = ASXEngine.ASXOptions
+        wx.WindSpeedKT = Math.Min(wx.WindSpeedKT, CInt(options.Item("MaximumSurfaceWindSpeed")))
+        wx.WindGustKT = Math.Min(wx.WindGustKT, CInt(options.Item("MaximumSurfaceWindSpeed")))
+        wx.VisibilityM = CInt(Math.Max(Conversion.SMToMeters(CSng(options.Item("MinimumVisibilitySM"))),
+                                       Math.Min(Conversion.SMToMeters(CSng(options.Item("MaximumVisibilitySM"))), wx.VisibilityM)))
+        If wx.CloudLayers IsNot Nothing Then wx.CloudLayers = wx.CloudLayers.OrderBy(Function(layer) layer.BaseFeetMSL).Take(CInt(options.Item("MaximumCloudLayers"))).ToArray
+
         Dim parts As New List(Of String)
         parts.Add(wx.ICAOID)
         parts.Add(If(wx.ObservationTime = Nothing, "000000", wx.ObservationTime.ToString("ddHHmm")) & "Z")

@@ -11,7 +11,8 @@ Public Class Synthesis
 
     ''' <summary>
     ''' With download set, fetches the reports at the WeatherURL option and decodes every METAR line
-    ''' of a known station into PointData; then sends the stations in range.
+    ''' of a known station into PointData; then, with the options as they stand, queues the dynamic
+    ''' rate and sends the stations in range.
     ''' </summary>
     Public Shared Sub RefreshWx(ByVal download As Boolean)
         If download Then
@@ -29,6 +30,7 @@ Public Class Synthesis
                 Logging.AddMessage("Weather reports decoded: " & decoded.Count & " station(s)", Logging.CategoryType.WeatherCategory)
             End If
         End If
+        WeatherOutput.SendDynamicRate()
         WeatherOutput.SendLocalRange()
     End Sub
 
@@ -57,7 +59,8 @@ Public Class Synthesis
         End Try
 
         For Each token In tokens.Skip(2)
-            If token = "RMK" Then Exit For
+            ' The observation ends at the remarks or at a trend (what is forecast to follow it).
+            If token = "RMK" OrElse token = "TEMPO" OrElse token = "BECMG" OrElse token = "NOSIG" Then Exit For
             Dim m As Match
             m = Regex.Match(token, "^(\d{3}|VRB)(\d{2,3})(?:G(\d{2,3}))?(KT|MPS|KMH)$")
             If m.Success Then

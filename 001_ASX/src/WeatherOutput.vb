@@ -51,6 +51,16 @@ Public Class WeatherOutput
     End Sub
 
     ''' <summary>
+    ''' Queues the DynamicRateofChangePercent option for the simulator; SCAccess turns the percent
+    ''' into the rate. Nothing is queued while FSIO is not connected.
+    ''' </summary>
+    Public Shared Sub SendDynamicRate()
+        If Not FSIO Is Nothing AndAlso FSIO.Connected Then
+            XEngine_Module_Interface.SCAccess.Add_To_Queue(New SCQueueStruct With {.QType = Qtypes.SetDynamicRate, .IntData1 = CInt(ASX.ASXEngine.ASXOptions.Item("DynamicRateofChangePercent"))})
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Queues a single station instead of sending it directly. An index past the end of StationData
     ''' is ignored. seconds travels as IntData1 of the queue item.
     ''' </summary>

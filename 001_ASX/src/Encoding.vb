@@ -15,8 +15,9 @@ Public Class Encoding
     ''' </summary>
     Public Shared Function EncodeforFSX(ByVal wx As WorldData.Weather.WeatherType, ByVal elevationM As Integer) As String
         Dim options = ASXEngine.ASXOptions
-        wx.WindSpeedKT = Math.Min(wx.WindSpeedKT, CInt(options.Item("MaximumSurfaceWindSpeed")))
-        wx.WindGustKT = Math.Min(wx.WindGustKT, CInt(options.Item("MaximumSurfaceWindSpeed")))
+        Dim maximumWind = CInt(options.Item("MaximumSurfaceWindSpeed"))
+        wx.WindSpeedKT = Math.Min(wx.WindSpeedKT, maximumWind)
+        wx.WindGustKT = Math.Min(wx.WindGustKT, maximumWind)
         wx.VisibilityM = CInt(Math.Max(Conversion.SMToMeters(CSng(options.Item("MinimumVisibilitySM"))),
                                        Math.Min(Conversion.SMToMeters(CSng(options.Item("MaximumVisibilitySM"))), wx.VisibilityM)))
         If wx.CloudLayers IsNot Nothing Then wx.CloudLayers = wx.CloudLayers.OrderBy(Function(layer) layer.BaseFeetMSL).Take(CInt(options.Item("MaximumCloudLayers"))).ToArray

@@ -41,6 +41,11 @@ Public Class AvMathTests
     End Sub
 
     <Fact>
+    Public Sub UV_JustWestOfNorth_StaysAtNorth()
+        Assert.Equal("360,19", DirectionFuncs.UV_to_DirSpeedString(0.05, -10))
+    End Sub
+
+    <Fact>
     Public Sub UV_Calm_GivesDefaultDirection()
         Assert.Equal("225,00", DirectionFuncs.UV_to_DirSpeedString(0, 0))
     End Sub

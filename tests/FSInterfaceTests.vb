@@ -1,5 +1,6 @@
 Imports Utility
 Imports System.IO
+Imports System.Runtime.InteropServices
 Imports FSInterface
 Imports WorldData
 
@@ -105,6 +106,11 @@ Public Class MainInterfaceTests
             Assert.Equal(-122.25F, fsio.fslongitude)
             Assert.Equal(272, fsio.fstrueheading)
             Assert.True(fsio.SimisRunning)
+            Assert.True(fsio.fscom1transmit)
+            Assert.False(fsio.fscom2transmit)
+            ' The simulator hands the radio request over as 2 FLOAT64 and 5 INT32 values.
+            Assert.Equal(36, Marshal.SizeOf(GetType(MainInterface.Struct2)))
+            Assert.Equal(36, Marshal.SizeOf(GetType(MainInterfacefrmHOLD.Struct2)))
 
             fsio.SendMETAR("KSEA 151753Z 18010KT 9999 FEW030 15/07 Q1013")
             fsio.GetMETAR("KSEA")

@@ -24,6 +24,26 @@ Public Class TestsEngine
     End Property
 End Class
 
+Namespace Global.Throwing
+    ''' <summary>A module whose LoadModule throws (Throwing.dll holds Throwing.ThrowingEngine).</summary>
+    Public Class ThrowingEngine
+        Implements Module_Interface
+        Public Function LoadModule() As Boolean Implements Module_Interface.LoadModule
+            Throw New InvalidOperationException("cannot load")
+        End Function
+        Public ReadOnly Property modulename As String Implements Module_Interface.modulename
+            Get
+                Return "Throwing"
+            End Get
+        End Property
+        Public ReadOnly Property loadprogress As Integer Implements Module_Interface.loadprogress
+            Get
+                Return 0
+            End Get
+        End Property
+    End Class
+End Namespace
+
 Public Class SCAccessTests
 
     Private Shared Function Item(text As String) As SCQueueStruct
@@ -121,7 +141,7 @@ Public Class XEngineStartTests
         Dim folder = Stand.NewFolder()
         Dim modules = Path.Combine(folder, "Modules")
         Directory.CreateDirectory(modules)
-        File.Copy(GetType(TestsEngine).Assembly.Location, Path.Combine(modules, "Tests.dll"))
+        File.Copy(GetType(TestsEngine).Assembly.Location, Path.Combine(modules, "Throwing.dll"))
         File.Copy(GetType(AvMath.Conversion).Assembly.Location, Path.Combine(modules, "AvMath.dll"))
         File.WriteAllText(Path.Combine(modules, "readme.txt"), "not a module")
         GlobalData.GlobalRootFolder = folder & "\"
@@ -129,6 +149,20 @@ Public Class XEngineStartTests
         GlobalData.ModuleTrigger = Nothing
         GlobalData.ModuleInstance = Nothing
         Using main As New XEngine.Main
+            ' No module loads: start-up still completes. With ForceShutDown set, the loops it
+            ' starts end at once.
+            GlobalData.ForceShutDown = True
+            Try
+                Invoke(main, "allthreadscomplete")
+                XEngine.Main.scq.Join()
+                Threading.Thread.Sleep(1000)
+            Finally
+                GlobalData.ForceShutDown = False
+            End Try
+            Assert.Null(GlobalData.ModuleList)
+            Assert.Empty(GlobalData.ModuleInstance)
+
+            File.Copy(GetType(TestsEngine).Assembly.Location, Path.Combine(modules, "Tests.dll"))
             Invoke(main, "LoadModules")
         End Using
         Assert.Equal({"Tests.dll"}, GlobalData.ModuleList)

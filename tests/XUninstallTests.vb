@@ -97,9 +97,14 @@ Public Class XUninstallTests
         Directory.CreateDirectory(Path.Combine(sim, "Texture"))
         Directory.CreateDirectory(Path.Combine(sim, "Sound", "thunder"))
         Stand.SetValue("Software\\DraroFen\\XGraphics\\", "Install_Path", Win(Path.Combine(root, "Apps", "DraroFen", "XGraphics")))
+        ' Two files that cannot be put back (a folder holds their place; Mono copies into a folder
+        ' unless that too holds one): each is counted, and the rest of the folder is still restored.
+        Touch("data/DraroFen/XGraphics/backups/initial_backup/texture/cloud2.bmp", "data/DraroFen/XGraphics/backups/initial_backup/texture/cloud3.bmp")
+        Directory.CreateDirectory(Path.Combine(sim, "Texture", "cloud2.bmp", "cloud2.bmp"))
+        Directory.CreateDirectory(Path.Combine(sim, "Texture", "cloud3.bmp", "cloud3.bmp"))
 
         Uninstall("XGraphics")
-        Assert.Equal(0, XUninstall_Data.ErrorCount)
+        Assert.Equal(2, XUninstall_Data.ErrorCount)
         Assert.Equal("data/DraroFen/XGraphics/backups/initial_backup/texture/cloud1.bmp", File.ReadAllText(Path.Combine(sim, "Texture", "cloud1.bmp")))
         Assert.True(File.Exists(Path.Combine(sim, "Sound", "thunder", "t1.wav")))
         ' Roots left empty go; the one that still holds XEngine stays.
@@ -109,6 +114,7 @@ Public Class XUninstallTests
         Assert.True(Exists("config/DraroFen"))
 
         ' Run again, the registry setting is gone: logged on the desktop and counted.
+        XUninstall_Data.ErrorCount = 0
         Uninstall("XGraphics")
         Assert.Equal(1, XUninstall_Data.ErrorCount)
         Assert.Contains("The registry setting for XGraphics is missing!", File.ReadAllText(Path.Combine(root, "Desktop", "XGraphics_error_log.txt")))

@@ -59,6 +59,11 @@ Public Class SCAccess
     Public Shared AddLock As Boolean = False
     Public Shared RemoveLock As Boolean = False
     Public Shared ReadLock As Boolean = False
+    ''' <summary>
+    ''' Held while a thread waits for the flags above to clear and sets its own, so two threads
+    ''' cannot both find them clear and work on the queue at once.
+    ''' </summary>
+    Private Shared ReadOnly FlagLock As New Object
 
     Public Shared Sub WaitForFreeLock()
         Dim counter As Integer = 0
@@ -81,8 +86,10 @@ Public Class SCAccess
         'if adding with highest priority, find the last item in the list with the SAME priority which is highest
         'we'll insert directly after it
         Try
-            WaitForFreeLock()
-            AddLock = True
+            SyncLock FlagLock
+                WaitForFreeLock()
+                AddLock = True
+            End SyncLock
 
             ' Each add raises the running total by 0.0000001, e.g. the third item added gets ID
             ' 0.0000003.
@@ -120,13 +127,16 @@ Public Class SCAccess
             ' On failure the item is not queued and the flag is cleared so later callers do not
             ' wait forever.
             If AddLock Then AddLock = False
+            Logging.AddMessage("SC Queue add failed: " & ex.Message, Utility.Logging.CategoryType.ErrorCategory)
         End Try
     End Sub
 
     Public Shared Sub Remove_From_Queue(ByVal index As Integer)
         Try
-            WaitForFreeLock()
-            RemoveLock = True
+            SyncLock FlagLock
+                WaitForFreeLock()
+                RemoveLock = True
+            End SyncLock
 
             SCQueue.RemoveAt(index)
 
@@ -149,9 +159,10 @@ Public Class SCAccess
         While SCQueue.Count <> 0
 
             Try
-                WaitForFreeLock()
-
-                ReadLock = True
+                SyncLock FlagLock
+                    WaitForFreeLock()
+                    ReadLock = True
+                End SyncLock
 
                 ' GetLocalAC has no case here, so such an item is removed without action.
                 Select Case SCQueue(0).QType
@@ -225,7 +236,7 @@ Public Class SCAccess
                 Logging.AddMessage(Message & ex.Message, Utility.Logging.CategoryType.ErrorCategory)
                 ' A failing head item is dropped instead of retried, so one bad command cannot
                 ' stall the queue.
-                SCQueue.RemoveAt(0)
+                Remove_From_Queue(0)
             End Try
 
 

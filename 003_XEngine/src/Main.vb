@@ -120,6 +120,11 @@ Public Class Main
                     End If
                 Catch ex As Exception
                     Utility.Logging.AddMessage("Error loading module during LoadModule routine: " & ex.Message, Logging.CategoryType.ErrorCategory)
+                    ' A LoadModule that throws leaves the slot added above with no ModuleList entry;
+                    ' it is removed as on a False return, so both lists keep one index per module.
+                    If GlobalData.ModuleInstance IsNot Nothing AndAlso UBound(GlobalData.ModuleInstance) > If(GlobalData.ModuleList Is Nothing, -1, UBound(GlobalData.ModuleList)) Then
+                        ReDim Preserve GlobalData.ModuleInstance(UBound(GlobalData.ModuleInstance) - 1)
+                    End If
                 End Try
             End If '  If UCase(mModule.Extension) = ".DLL" Then
         Next
@@ -168,6 +173,7 @@ Public Class Main
                 ' Later code appends names directly to this path (e.g. "Modules", "WMM.COF"), so
                 ' it must end with a path separator.
                 GlobalData.GlobalRootFolder = FormatPath(CStr(mRegKey.GetValue("Install_Path")))
+                mRegKey.Close()
                 Station.airportdatafolder = GlobalData.GlobalRootFolder
                 If (GlobalData.GlobalRootFolder IsNot Nothing) And (Dir(GlobalData.GlobalRootFolder, FileAttribute.Directory) <> "") Then
                     ' Path OK, now do IO initialization stuff
@@ -388,8 +394,8 @@ Public Class Main
         If GlobalData.StraightToModuleNumber > -1 Then
             ' Setting this variable will make the form loader filter code skip the specified module, which in this case is Module 0, the login.
             GlobalData.ModuleTrigger(GlobalData.StraightToModuleNumber) = "True"
-        Else
-            ' Module 0 is triggered by default, which needs at least one entry in ModuleTrigger.
+        ElseIf GlobalData.ModuleTrigger IsNot Nothing Then
+            ' Module 0 is triggered by default; with no module loaded there is none to trigger.
             GlobalData.ModuleTrigger(0) = "True"
         End If
 
@@ -548,6 +554,7 @@ Public Class Main
             Logging.AddMessage("Additional stations database load compete for " & tempval.ToString & " stations")
         Catch ex As Exception
             Logging.AddMessage("Additional stations database load error: " & ex.Message)
+            If fhandle > 0 Then FileClose(fhandle)
         End Try
     End Sub
 

@@ -80,7 +80,7 @@ Public Class DirectionFuncs
                 If dirv < 0 Then
                     dir = Math.Abs(Math.Atan2(-Math.Abs(diru), -Math.Abs(dirv)) * 57.29578 + 90) - 90
                     If dir < 0 Then dir += 360
-                    If dir > 359 Then dir -= 360
+                    If dir >= 360 Then dir -= 360
                 Else
                     dir = Math.Abs(Math.Atan2(-Math.Abs(dirv), -Math.Abs(diru)) * 57.29578 + 0) - 90
                     If dir < 0 Then dir += 360

@@ -80,7 +80,7 @@ Public Class FilesClass
                             drive &= "\"
                         End If
                         'save value in registry for future pickup
-                        Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\DraroFen\XEngine", True)
+                        Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\DraroFen\XEngine")
                         ' Stores the chosen folder under the same value the Get properties read
                         ' first, so later calls find it without asking again.
                         key.SetValue(valuename, drive, RegistryValueKind.String)
@@ -263,6 +263,7 @@ Public Class FilesClass
 
     Public Shared Sub GetFSStationMappingFile(Optional ByVal bw As BackgroundWorker = Nothing, Optional ByVal altpath As String = Nothing)
         'Loading station data from fsdisk for use in metar retrieval/placement
+        Dim fs As FileStream = Nothing
         Try
             Dim ipath As String = GetFSPath()
 
@@ -272,7 +273,7 @@ Public Class FilesClass
 
             Dim wxmapfile As String = ipath & "Weather\wxmapping.bin"
             Dim f As Integer = FreeFile()
-            Dim fs As FileStream = New FileStream(wxmapfile, FileMode.Open, IO.FileAccess.Read, FileShare.Read)
+            fs = New FileStream(wxmapfile, FileMode.Open, IO.FileAccess.Read, FileShare.Read)
             fs.Seek(0, SeekOrigin.Begin)
 
             ' Only ReadByte and ReadSingle are used, so the encoding passed here does not affect
@@ -327,11 +328,12 @@ Public Class FilesClass
                     Next
                 Catch ex As Exception
                     Logging.AddMessage("Incomplete data found in FSX wx station listing.. skipping station", Logging.CategoryType.WarningCategory, Nothing)
+                    Continue Do
                 End Try
 
                 ' Longitudes stored in the 0-360 range are shifted to negative east/west form,
                 ' e.g. 200 becomes -160.
-                If lon > 179 Then
+                If lon > 180 Then
                     lon -= 360
                 End If
 
@@ -381,6 +383,7 @@ Public Class FilesClass
             Logging.AddMessage("Airports Database loaded...", Logging.CategoryType.GeneralCategory, Nothing)
         Catch ex As Exception
             Logging.AddMessage("Error loading FSX station database - please make sure FSX is properly installed: " & ex.Message, Logging.CategoryType.WarningCategory, Nothing)
+            If fs IsNot Nothing Then fs.Close()
         End Try
     End Sub
 

@@ -41,8 +41,8 @@ Public Class MainInterface
         Dim com1frequency As Double
         Dim com2frequency As Double
         Dim comreceiveall As Boolean
-        Dim com1status As Byte
-        Dim com2status As Byte
+        Dim com1status As Integer
+        Dim com2status As Integer
         Dim com1transmit As Boolean
         Dim com2transmit As Boolean
     End Structure
@@ -181,7 +181,7 @@ Public Class MainInterface
             my_simconnect.AddToDataDefinition(DEFINITIONS.Struct3, "Elevator Position", "Position", SIMCONNECT_DATATYPE.INT32, 0.0F, SimConnect.SIMCONNECT_UNUSED)
             my_simconnect.AddToDataDefinition(DEFINITIONS.Struct3, "Aileron Position", "Position", SIMCONNECT_DATATYPE.INT32, 0.0F, SimConnect.SIMCONNECT_UNUSED)
 
-            my_simconnect.AddToDataDefinition(DEFINITIONS.Struct4, "Rotation Velocity Body Z", "feet per second squared", SIMCONNECT_DATATYPE.FLOAT64, 0.0F, SimConnect.SIMCONNECT_UNUSED)
+            my_simconnect.AddToDataDefinition(DEFINITIONS.Struct4, "Rotation Velocity Body Z", "radians per second", SIMCONNECT_DATATYPE.FLOAT64, 0.0F, SimConnect.SIMCONNECT_UNUSED)
 
             my_simconnect.AddToDataDefinition(DEFINITIONS.Struct5, "Velocity Body Z", "feet per second squared", SIMCONNECT_DATATYPE.FLOAT64, 0.0F, SimConnect.SIMCONNECT_UNUSED)
 
@@ -341,8 +341,8 @@ Public Class MainInterface
                 fscomreceiveall = Struct2Obj.comreceiveall
                 fscom1status = Struct2Obj.com1status
                 fscom2status = Struct2Obj.com2status
-                fscom1transmit = Struct2Obj.com2transmit
-                fscom2transmit = Struct2Obj.com1transmit
+                fscom1transmit = Struct2Obj.com1transmit
+                fscom2transmit = Struct2Obj.com2transmit
         End Select
         LastRequestUpdate = Now
 

@@ -72,8 +72,8 @@ Public Class MainInterfacefrmHOLD
         Public com1frequency As Double
         Public com2frequency As Double
         Public comreceiveall As Boolean
-        Public com1status As Byte
-        Public com2status As Byte
+        Public com1status As Integer
+        Public com2status As Integer
         Public com1transmit As Boolean
         Public com2transmit As Boolean
     End Structure
@@ -158,7 +158,7 @@ Public Class MainInterfacefrmHOLD
             my_simconnect.AddToDataDefinition(DEFINITIONS.Struct3, "Elevator Position", "Position", SIMCONNECT_DATATYPE.INT32, 0.0F, SimConnect.SIMCONNECT_UNUSED)
             my_simconnect.AddToDataDefinition(DEFINITIONS.Struct3, "Aileron Position", "Position", SIMCONNECT_DATATYPE.INT32, 0.0F, SimConnect.SIMCONNECT_UNUSED)
 
-            my_simconnect.AddToDataDefinition(DEFINITIONS.Struct4, "Rotation Velocity Body Z", "feet per second squared", SIMCONNECT_DATATYPE.FLOAT64, 0.0F, SimConnect.SIMCONNECT_UNUSED)
+            my_simconnect.AddToDataDefinition(DEFINITIONS.Struct4, "Rotation Velocity Body Z", "radians per second", SIMCONNECT_DATATYPE.FLOAT64, 0.0F, SimConnect.SIMCONNECT_UNUSED)
 
             'associate a system event (subscribing to the event)
             my_simconnect.SubscribeToSystemEvent(EVENT_ID.EVENT_SIMSTART, "SimStart")
@@ -398,7 +398,8 @@ Public Class MainInterfacefrmHOLD
         System.Threading.Thread.CurrentThread.Priority = Threading.ThreadPriority.Highest
 
         ' The form only hosts the connection and timer, so it stays hidden and out of the taskbar.
-        Me.Hide() 'hide the form on load
+        ' Hidden once Show has finished, as a Hide during Load is undone when the form is shown.
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Hide)) 'hide the form on load
         Me.ShowInTaskbar = False 'and hide from taskbar
         Try
         Catch ex As Exception

@@ -15,6 +15,7 @@ Friend Class XUninstall_Registry_Methods
             End Try
 
             If CurrentKey IsNot Nothing Then
+                CurrentKey.Close()
 
                 ' The count is read under CurrentUser, where the delete also runs; DeleteSubKey
                 ' throws on a key that still has subkeys, so the tree form is needed then.
@@ -47,6 +48,7 @@ Friend Class XUninstall_Registry_Methods
             If k IsNot Nothing Then
                 'Get Key Count
                 GetDraroFenKeyCount = k.SubKeyCount
+                k.Close()
             End If
 
         Catch ex As Exception
@@ -89,7 +91,8 @@ Friend Class XUninstall_Registry_Methods
 
             'Try and get the setting from the registry
             If Not (myKey Is Nothing) Then
-                Return CStr(myKey.GetValue(stringVal))
+                GetRegSetting = CStr(myKey.GetValue(stringVal))
+                myKey.Close()
             Else
                 'Something went wrong or the value isnt stored..  Return Nothing so we know to search the disk drive for FSX
                 Return Nothing

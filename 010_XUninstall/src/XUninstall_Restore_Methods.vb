@@ -25,7 +25,12 @@ Public Class XUninstall_Restore_Methods
                     For i = 0 To fileStringArray.Length - 1
                         BackupFileArray = fileStringArray(i).Split("\"c, "/"c)
                         file = BackupFileArray(BackupFileArray.Length - 1)
-                        System.IO.File.Copy(location & "\" & file, destination & "\" & file, True)
+                        ' One file that cannot be copied is logged and the rest are still restored.
+                        Try
+                            System.IO.File.Copy(location & "\" & file, destination & "\" & file, True)
+                        Catch ex As Exception
+                            XUninstall_Error_Logging.LogError("File Restore Error: " & ex.Message)
+                        End Try
                         BackupFileArray = Nothing
                         ' Uses i before the file counts, so 4 files report 0, 25, 50, 75; the 100
                         ' after the loop completes it.

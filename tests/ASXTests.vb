@@ -177,8 +177,8 @@ Public Class WeatherOutputTests
         Next
         WeatherOutput.SendStation(1, 0, True)
         Dim queued = SCAccess.SCQueue.Cast(Of SCAccess.SCQueueStruct).ToArray
-        ' A three-letter ID is queued as it is.
-        Assert.Equal({"KSEA 000000Z", "KBFI 000000Z", "ABC 000000Z ", "GLOB 000000Z"}, queued.Select(Function(q) q.StringData1.Substring(0, 12)).ToArray)
+        ' A three-letter ID is not queued.
+        Assert.Equal({"KSEA 000000Z", "KBFI 000000Z", "GLOB 000000Z"}, queued.Select(Function(q) q.StringData1.Substring(0, 12)).ToArray)
         Assert.All(queued, Sub(q) Assert.Equal(SCAccess.Qtypes.WriteWx, q.QType))
         Assert.Equal(30, queued(0).IntData1)
         Assert.NotEqual(Nothing, Station.StationData(2).LastWriteUpdate)

@@ -15,7 +15,10 @@ Public Class FlightPlanDialogTests
         Return UI.Find(Of TextBox)(form, name)
     End Function
 
-    ''' <summary>Clicks a button of the dialog; a Msg it opens is answered OK and its message returned.</summary>
+    ''' <summary>
+    ''' Clicks a button of the dialog; a Msg it opens is answered OK and its message returned, any
+    ''' other dialog (the file dialog) is closed.
+    ''' </summary>
     Private Shared Function Press(form As Main_UI, button As String) As String
         Dim said As String = Nothing
         Using answer As New Timer With {.Interval = 100}
@@ -23,6 +26,9 @@ Public Class FlightPlanDialogTests
                                         For Each open In Application.OpenForms.OfType(Of Msg).ToArray
                                             said = open.Message
                                             UI.ClickOn(UI.Find(Of Control)(open, "btn_OK"))
+                                        Next
+                                        For Each open In Application.OpenForms.Cast(Of Form).Where(Function(f) Not TypeOf f Is Main_UI AndAlso Not TypeOf f Is Msg).ToArray
+                                            open.Close()
                                         Next
                                     End Sub
             answer.Start()
@@ -41,6 +47,9 @@ Public Class FlightPlanDialogTests
             Box(form, "txtDeptID").Text = "ksea"
             Box(form, "txtDestID").Text = "KPDX"
             Box(form, "txtAltID").Text = "KBFI"
+            ' A cancelled import leaves the typed airports in use.
+            Press(form, "btn_Import")
+            Assert.True(Box(form, "txtDeptID").Enabled)
             Assert.Null(Press(form, "btn_Process"))
             Assert.False(form.Visible)
         End Using
@@ -50,9 +59,9 @@ Public Class FlightPlanDialogTests
         Assert.Equal("Boeing Field", plan.Alternate.AirportName)
         Assert.Equal(200, plan.FPSpd)
         Assert.Equal(5000, plan.FPAlt)
-        Assert.Equal(4, plan.Waypoints.Length)
-        Assert.Equal(FlightPlan.WPRouteTypes.Alternate, plan.Waypoints(3).wpRouteTye)
-        Assert.Equal(Station.StationTypes.Airport, plan.Waypoints(3).wpType)
+        Assert.Equal({"KSEA", "KPDX", "KBFI"}, plan.Waypoints.Select(Function(w) w.ICAO).ToArray)
+        Assert.Equal(FlightPlan.WPRouteTypes.Alternate, plan.Waypoints(2).wpRouteTye)
+        Assert.Equal(Station.StationTypes.Airport, plan.Waypoints(2).wpType)
 
         Using form As New Main_UI
             form.Show()
@@ -60,12 +69,13 @@ Public Class FlightPlanDialogTests
             Assert.Equal("KSEA", Box(form, "txtDeptID").Text)
             Assert.False(Box(form, "txtDeptID").Enabled)
             Box(form, "txtAltID").Text = "KSEA"
-            Box(form, "txtSpeed").Text = "150"
+            ' Pasted text is not filtered by the key handler.
+            Box(form, "txtSpeed").Text = "150 kt"
             Press(form, "btn_Process")
         End Using
         plan = FlightPlan.FlightPlanData
-        Assert.Equal(4, plan.Waypoints.Length)
-        Assert.Equal("KSEA", plan.Waypoints(3).ICAO)
+        Assert.Equal(3, plan.Waypoints.Length)
+        Assert.Equal("KSEA", plan.Waypoints(2).ICAO)
         Assert.Equal(150, plan.FPSpd)
 
         Using form As New Main_UI
@@ -75,6 +85,7 @@ Public Class FlightPlanDialogTests
             Assert.Equal("", Box(form, "txtDeptID").Text)
             Box(form, "txtDeptID").Text = "ZZZZ"
             Box(form, "txtDestID").Text = "KPDX"
+            Box(form, "txtCruiseAlt").Text = "high"
             Assert.Equal("Please choose a proper Departure ICAO ID", Press(form, "btn_Process"))
             Assert.True(form.Visible)
             Box(form, "txtDeptID").Text = "KSEA"

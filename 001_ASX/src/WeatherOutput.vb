@@ -109,7 +109,6 @@ Public Class WeatherOutput
                     End If
 
 
-                    skip = False
                     'EXPERIMENTAL
                     'Don't send virtual ICAO stations if the option
                     If ASX.ASXEngine.ASXOptions.Item("CreateVirtualStations") = False Then

@@ -38,10 +38,6 @@ Public Class Main_UI
 
     Private Sub btn_Import_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Import.Click
 
-        ' Locks the airport fields so Process keeps the imported airports.
-        txtDeptID.Enabled = False
-        txtDestID.Enabled = False
-
         OpenFileDialog1.InitialDirectory = FSInterface.FilesClass.GetFSMyDocumentsPath
 
 
@@ -54,6 +50,10 @@ Public Class Main_UI
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             NewPlan = OpenFileDialog1.FileName
             getFpData(NewPlan)
+            ' Locks the airport fields so Process keeps the imported airports; a cancelled
+            ' import leaves them as they were.
+            txtDeptID.Enabled = False
+            txtDestID.Enabled = False
 
             Dim ES_REG_KEY As String = "Software\DraroFen\XEngine"
             Dim ES_REG_VALUE As String = "LastPlanPath"
@@ -63,8 +63,9 @@ Public Class Main_UI
 
             ' Stored with a trailing backslash, for example "C:\Plans\x.pln" gives "C:\Plans\".
             If Not FolderName.EndsWith("\") Then FolderName &= "\"
-            Dim Reg As RegistryKey = Registry.CurrentUser.OpenSubKey(ES_REG_KEY, True)
+            Dim Reg As RegistryKey = Registry.CurrentUser.CreateSubKey(ES_REG_KEY)
             Reg.SetValue(ES_REG_VALUE, CType(FolderName, String), RegistryValueKind.String)
+            Reg.Close()
 
         End If
 
@@ -90,12 +91,12 @@ Public Class Main_UI
             DestID = txtDestID.Text.Trim
             AltID = txtAltID.Text.Trim
             If Not txtSpeed.Text.Trim.Length = 0 Then
-                FPSpd = CInt(txtSpeed.Text.Trim)
+                FPSpd = CInt(Val(txtSpeed.Text.Trim))
             Else : FPSpd = 0
             End If
 
             If Not txtCruiseAlt.Text.Trim.Length = 0 Then
-                FPCruise = CInt(txtCruiseAlt.Text.Trim)
+                FPCruise = CInt(Val(txtCruiseAlt.Text.Trim))
             Else : FPCruise = 0
             End If
 
@@ -117,9 +118,8 @@ Public Class Main_UI
                 .wpRouteTye = FlightPlan.WPRouteTypes.Departure
                 .wpType = StationRecord.StationType
             End With
-            ' Slots 0 and 1 hold departure and destination. Slot 2 stays empty; an alternate is
-            ' appended after it at index 3.
-            ReDim mFPStruct.Waypoints(2)
+            ' Slots 0 and 1 hold departure and destination; an alternate is appended at index 2.
+            ReDim mFPStruct.Waypoints(1)
             mFPStruct.Waypoints(0) = mFPWaypoint
 
             If DestID.Trim.Length > 0 Then
@@ -189,8 +189,9 @@ Public Class Main_UI
             txtCruiseAlt.Text = "5000"
         End If
 
-        FPSpd = CInt(txtSpeed.Text.Trim)
-        FPCruise = CInt(txtCruiseAlt.Text.Trim)
+        ' Val reads pasted text that the key filter never saw: "abc" gives 0, "150 kt" 150.
+        FPSpd = CInt(Val(txtSpeed.Text.Trim))
+        FPCruise = CInt(Val(txtCruiseAlt.Text.Trim))
 
         mFPStruct.FPSpd = FPSpd
         mFPStruct.FPAlt = FPCruise

@@ -173,19 +173,24 @@ Public Class Form1
                 For Each dir1 In dirinfo.GetDirectories()
                     Dim dirinfo2 As New IO.DirectoryInfo(dir1.FullName)
                     Dim dir2 As IO.DirectoryInfo = Nothing
-                    For Each dir2 In dirinfo2.GetDirectories()
-                        Try
-                            If UCase(dir2.Name).StartsWith("PANEL") Then
-                                If Dir(dir2.FullName & "\panel.cfg", FileAttribute.Normal) <> "" Then
-                                    ' found panel module
-                                    ' add aircraft path to aircraft array
-                                    If AircraftPath Is Nothing Then ReDim AircraftPath(0) Else ReDim Preserve AircraftPath(UBound(AircraftPath) + 1)
-                                    AircraftPath(UBound(AircraftPath)) = dir2.FullName & "\panel.cfg"
+                    ' An aircraft whose subfolders cannot be listed is skipped like a failing
+                    ' subfolder, and the scan goes on with the next aircraft.
+                    Try
+                        For Each dir2 In dirinfo2.GetDirectories()
+                            Try
+                                If UCase(dir2.Name).StartsWith("PANEL") Then
+                                    If Dir(dir2.FullName & "\panel.cfg", FileAttribute.Normal) <> "" Then
+                                        ' found panel module
+                                        ' add aircraft path to aircraft array
+                                        If AircraftPath Is Nothing Then ReDim AircraftPath(0) Else ReDim Preserve AircraftPath(UBound(AircraftPath) + 1)
+                                        AircraftPath(UBound(AircraftPath)) = dir2.FullName & "\panel.cfg"
+                                    End If
                                 End If
-                            End If
-                        Catch ex As Exception
-                        End Try
-                    Next
+                            Catch ex As Exception
+                            End Try
+                        Next
+                    Catch ex As Exception
+                    End Try
                     dirinfo2 = Nothing
                 Next
                 dirinfo = Nothing

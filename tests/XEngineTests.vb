@@ -9,7 +9,7 @@ Imports XEngine_Module_Interface.SCAccess
 ''' <summary>A module by XEngine's rule: Tests.dll holds Tests.TestsEngine.</summary>
 Public Class TestsEngine
     Implements Module_Interface
-    Public Function LoadModule() As Boolean Implements Module_Interface.LoadModule
+    Public Overridable Function LoadModule() As Boolean Implements Module_Interface.LoadModule
         Return True
     End Function
     Public ReadOnly Property modulename As String Implements Module_Interface.modulename
@@ -27,20 +27,10 @@ End Class
 Namespace Global.Throwing
     ''' <summary>A module whose LoadModule throws (Throwing.dll holds Throwing.ThrowingEngine).</summary>
     Public Class ThrowingEngine
-        Implements Module_Interface
-        Public Function LoadModule() As Boolean Implements Module_Interface.LoadModule
+        Inherits Global.Tests.TestsEngine
+        Public Overrides Function LoadModule() As Boolean
             Throw New InvalidOperationException("cannot load")
         End Function
-        Public ReadOnly Property modulename As String Implements Module_Interface.modulename
-            Get
-                Return "Throwing"
-            End Get
-        End Property
-        Public ReadOnly Property loadprogress As Integer Implements Module_Interface.loadprogress
-            Get
-                Return 0
-            End Get
-        End Property
     End Class
 End Namespace
 

@@ -31,7 +31,7 @@ rm -rf "$ROOT"
 DF="$ROOT/DraroFen"; FS="$ROOT/FSX"; FSDATA="$APPDATA/Microsoft/FSX"
 mkdir -p "$DF/Modules" "$DF/ASX" "$FS/weather" "$FS/Gauges" "$FS/SimObjects/Airplanes" "$FS/SimObjects/Rotorcraft" "$FSDATA" \
          "$APPDATA/DraroFen/XEngine/ASX" "$HOME/Desktop"
-cp -r "$top/003_XEngine/src/bin/Debug/net48/." "$DF/"
+cp -r "$top/XEngine/bin/Debug/net48/." "$DF/"
 cp "$top/001_ASX/src/bin/Debug/net48/ASX.dll" "$DF/Modules/ASX.DLL"
 cp -n "$top/001_ASX/src/bin/Debug/net48/"*.dll "$DF/" && rm "$DF/ASX.dll"
 cp "$here/DownloadStations.dat" "$DF/ASX/"

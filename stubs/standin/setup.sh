@@ -32,8 +32,8 @@ DF="$ROOT/DraroFen"; FS="$ROOT/FSX"; FSDATA="$APPDATA/Microsoft/FSX"
 mkdir -p "$DF/Modules" "$DF/ASX" "$FS/weather" "$FS/Gauges" "$FS/SimObjects/Airplanes" "$FS/SimObjects/Rotorcraft" "$FSDATA" \
          "$APPDATA/DraroFen/XEngine/ASX" "$HOME/Desktop"
 cp -r "$top/XEngine/bin/Debug/net48/." "$DF/"
-cp "$top/001_ASX/src/bin/Debug/net48/ASX.dll" "$DF/Modules/ASX.DLL"
-cp -n "$top/001_ASX/src/bin/Debug/net48/"*.dll "$DF/" && rm "$DF/ASX.dll"
+cp "$top/ASX/bin/Debug/net48/ASX.dll" "$DF/Modules/ASX.DLL"
+cp -n "$top/ASX/bin/Debug/net48/"*.dll "$DF/" && rm "$DF/ASX.dll"
 cp "$here/DownloadStations.dat" "$DF/ASX/"
 
 # The simulator's station database: 4 ID bytes, latitude, longitude, elevation as singles, a name.
@@ -61,7 +61,7 @@ cp "$here/panels/panel.cfg" "$FS/SimObjects/Rotorcraft/R22/panel/panel.cfg"
 cp "$FS/weather/wxmapping.BIN" "$FSDATA/wxstationlist.BIN"
 ln -sf wxstationlist.BIN "$FSDATA/wxstationlist.bin"
 printf '[Main]\nUser Objects=Airplane, Helicopter\n' > "$FSDATA/fsx.CFG"
-sed "s#^WeatherURL=.*#WeatherURL=file://$here/metars.txt#" "$top/001_ASX/src/DefaultOptions.cfg" > "$APPDATA/DraroFen/XEngine/ASX/DefaultOptions.cfg"
+sed "s#^WeatherURL=.*#WeatherURL=file://$here/metars.txt#" "$top/ASX/DefaultOptions.cfg" > "$APPDATA/DraroFen/XEngine/ASX/DefaultOptions.cfg"
 rm -f "$APPDATA/DraroFen/XEngine/ASX/ASX.cfg"
 
 HKCU="$HOME/.mono/registry/CurrentUser"; HKLM="/etc/mono/registry/LocalMachine"

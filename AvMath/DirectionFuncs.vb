@@ -10,13 +10,10 @@ Public Class DirectionFuncs
     ''' </summary>
     Public Shared Function HeadingDiff(ByVal head1 As Integer, ByVal head2 As Integer)
         ' Result is the plain absolute difference with no wrap at north; 350 and 10 give 340.
-        Dim uno, dos As Integer
-        Dim tres As Integer
-        tres = 0
-        uno = head1 - 180
-        dos = head2 - 180
-        tres = Math.Abs(uno - dos)
-        Return (tres)
+        Dim shifted1, shifted2 As Integer
+        shifted1 = head1 - 180
+        shifted2 = head2 - 180
+        Return Math.Abs(shifted1 - shifted2)
     End Function
     ''' <summary>
     ''' Converts a direction and speed pair for the purposes of getting the u

@@ -136,20 +136,20 @@ Public Class Logging
     Public Shared ReadOnly Property MessageQueue() As String
         Get
             ' Returns Nothing, not an empty string, when the queue is empty.
-            Dim tmp As String = Nothing
+            Dim queueText As String = Nothing
 
             ' Exit if no msgs
-            If MsgQueue Is Nothing Then Return tmp
+            If MsgQueue Is Nothing Then Return queueText
 
-            ' Add each entry to tmp
+            ' Add each entry to queueText
             For i As Integer = 0 To UBound(MsgQueue)
                 ' Every entry, including the last, is followed by CRLF.
-                tmp += MsgQueue(i)
-                tmp += vbCrLf
+                queueText += MsgQueue(i)
+                queueText += vbCrLf
             Next
 
             ' Return
-            Return tmp
+            Return queueText
 
         End Get
     End Property

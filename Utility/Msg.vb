@@ -36,7 +36,7 @@ Public Class Msg
     ''' Starts as OK, the zero value, so closing the form without a button click reports OK.
     ''' </summary>
     Private sResult As eResult
-    Private IconImage As eMessageIcon
+    Private sIcon As eMessageIcon
 
 #End Region
 
@@ -87,10 +87,10 @@ Public Class Msg
     ''' <remarks></remarks>
     Public Property MessageIcon() As eMessageIcon
         Get
-            MessageIcon = IconImage
+            MessageIcon = sIcon
         End Get
         Set(ByVal Value As eMessageIcon)
-            IconImage = Value
+            sIcon = Value
 
         End Set
     End Property
@@ -135,7 +135,7 @@ Public Class Msg
         lbl_Header.Text = sTitle
         lbl_Message.Text = sMessage
 
-        Select Case IconImage
+        Select Case sIcon
             Case eMessageIcon.msgInformation
                 pic_Icon.Image = My.Resources.Resource1.MsgInformation
             Case eMessageIcon.msgExclamation

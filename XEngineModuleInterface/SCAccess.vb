@@ -99,13 +99,13 @@ Public Class SCAccess
             ' With fewer than two queued items the priority request is ignored and the item is
             ' appended as normal.
             If TopPriority And SCQueue.Count > 1 Then
-                Dim a As Integer
+                Dim lastHigh As Integer
                 Dim i As Integer
 
-                a = 0
+                lastHigh = 0
                 For i = 0 To SCQueue.Count - 1
                     If SCQueue(i).PriorityHigh = True Then
-                        a = i
+                        lastHigh = i
                     Else
                         Exit For
                     End If
@@ -115,7 +115,7 @@ Public Class SCAccess
                 ' The insert index is at least 1, so the head item that Process_Queue reads and
                 ' then removes at index 0 is never displaced. E.g. [H,H,L] puts the new item at 2;
                 ' [L,L] puts it at 1.
-                SCQueue.Insert(a + 1, InItem)
+                SCQueue.Insert(lastHigh + 1, InItem)
             Else
                 InItem.PriorityHigh = False
                 SCQueue.Add(InItem)
@@ -153,8 +153,6 @@ Public Class SCAccess
     Public Shared Sub Process_Queue()
         Dim SubCounter As Integer = 0
         Dim SubCount As Integer = 4
-        Dim PurgeList As New ArrayList()
-        PurgeList = SCQueue
 
         While SCQueue.Count <> 0
 
@@ -183,12 +181,12 @@ Public Class SCAccess
                             FSIO.CreateStation(SCQueue(0).StringData1, SCQueue(0).StringData2, SCQueue(0).SingleData1, SCQueue(0).SingleData2, SCQueue(0).SingleData3)
                             ' StringData1 must have at least four characters or this throws and
                             ' the item is purged.
-                            Logging.AddMessage("Added station to FSX: " & SCQueue(0).StringData1.substring(0, 4), Utility.Logging.CategoryType.FSWriteCategory)
+                            Logging.AddMessage("Added station to FSX: " & SCQueue(0).StringData1.Substring(0, 4), Utility.Logging.CategoryType.FSWriteCategory)
                             WorldData.Station.StationData(SCQueue(0).IntData1).Generated = True
                         End If
                     Case Qtypes.SendMessage
-                        If FSIO.connected = True Then
-                            FSIO.SendMessage(SCQueue(0).stringdata1)
+                        If FSIO.Connected = True Then
+                            FSIO.SendMessage(SCQueue(0).StringData1)
                         End If
                         Logging.AddMessage("Sent FSX message: " & SCQueue(0).StringData1, Utility.Logging.CategoryType.FSWriteCategory)
                     Case Qtypes.SetModeCustom
@@ -232,7 +230,7 @@ Public Class SCAccess
                 ReadLock = False
 
                 Dim Message As String = "SC Queue top-item purge: "
-                Message &= "Total Count: " & CType(SCQueue.Count, String)
+                Message &= "Total Count: " & SCQueue.Count
                 Logging.AddMessage(Message & ex.Message, Utility.Logging.CategoryType.ErrorCategory)
                 ' A failing head item is dropped instead of retried, so one bad command cannot
                 ' stall the queue.
@@ -263,21 +261,21 @@ Public Class SCAccess
     Public Shared Sub ThreadCode()
         Thread.CurrentThread.Priority = ThreadPriority.Normal
 
-        Dim SubCount As Integer = 0
-        Dim SubCounter As Integer = 4
+        Dim SubCounter As Integer = 0
+        Dim SubCount As Integer = 4
         ' Runs until ForceShutDown is set; when scanning is enabled, aircraft are polled on every
         ' fifth pass.
         Do Until ForceShutDown = True
             If Not FSIO Is Nothing Then
                 If EnableACScan = True Then
                     Try
-                        If SubCount >= SubCounter Then
+                        If SubCounter >= SubCount Then
                             If FSIO.Connected = True Then
                                 FSIO.Request_LocalAC()
                             End If
-                            SubCount = 0
+                            SubCounter = 0
                         Else
-                            SubCount += 1
+                            SubCounter += 1
                         End If
                     Catch ex As Exception
                         Logging.AddMessage("Problem requesting local aircraft: " & ex.Message, Utility.Logging.CategoryType.WarningCategory)

@@ -31,8 +31,8 @@ Public Class Main
     ''' Reading Handle in a field initializer creates the window handle while the form is
     ''' constructed, before Load runs.
     ''' </summary>
-    Dim tempptr As IntPtr = Me.Handle
-    Public Shared scq As Thread = New Thread(AddressOf ThreadCode)
+    Dim formHandle As IntPtr = Me.Handle
+    Public Shared SCQueueThread As Thread = New Thread(AddressOf ThreadCode)
     Private Const RequiredSimConnectVersion1 As String = "10.0.61242.0"
     Private Const RequiredSimConnectVersion2 As String = "10.0.61259.0"
 
@@ -68,7 +68,7 @@ Public Class Main
         ' Only one module per DLL allowed!  You can have other classes in the DLL, just only have one that actually inherits the Module_Interface class
         Dim mModuleDir As System.IO.DirectoryInfo                  ' Module directory
         Dim mModuleFiles() As FileInfo, mModule As FileInfo        ' Modules
-        Dim mModuleName As String = Nothing, mTempString As String = Nothing       ' Local strings
+        Dim mModuleName As String = Nothing, mTypeName As String = Nothing       ' Local strings
         Dim mModuleInst As XEngine_Module_Interface.Module_Interface     ' Our instance of the module
         Dim handle As System.Runtime.Remoting.ObjectHandle
         Dim mBaseName As String = Nothing, mFileName As String = Nothing
@@ -86,15 +86,15 @@ Public Class Main
                 mFileName = mModule.Name
                 ' Get the base name for portions below
                 mBaseName = Mid(mModule.Name, 1, Len(mModule.Name) - 4)
-                ' In mTempString, cook up the directory reference to the object we're going to instantiate based on the file name (base)
+                ' In mTypeName, cook up the directory reference to the object we're going to instantiate based on the file name (base)
                 ' Module name is something like "XENGINEDLL.XENGINEDLLEngine", which tells it to look for namespace XENGINEDLL, class type XENGINEDLLEngine
-                mTempString = mBaseName & "." & mBaseName & "Engine"
+                mTypeName = mBaseName & "." & mBaseName & "Engine"
                 ' Create A Handle To The Class/Type And Name Space Passed
                 Try
                     ' Any failure here or in Unwrap, such as a missing type, no public
                     ' parameterless constructor, or a type not implementing Module_Interface,
                     ' lands in the Catch, and the file is skipped.
-                    handle = System.Activator.CreateInstanceFrom(mModuleName, mTempString)
+                    handle = System.Activator.CreateInstanceFrom(mModuleName, mTypeName)
                     mModuleInst = handle.Unwrap()
                     Utility.Logging.AddMessage("Module Found: " & mModuleName, Logging.CategoryType.GeneralCategory)
                     If (GlobalData.ModuleInstance Is Nothing) Then
@@ -226,8 +226,8 @@ Public Class Main
             End If
         End If
         ' Log the version and do an on-top (of everything until things get loaded)
-        Dim verstr As FileVersionInfo = FileVersionInfo.GetVersionInfo(Application.ExecutablePath)
-        Logging.AddMessage(verstr.ProductName & " v" & verstr.ProductVersion & " " & verstr.LegalCopyright)
+        Dim versionInfo As FileVersionInfo = FileVersionInfo.GetVersionInfo(Application.ExecutablePath)
+        Logging.AddMessage(versionInfo.ProductName & " v" & versionInfo.ProductVersion & " " & versionInfo.LegalCopyright)
 
         SplashForm.Show()
         SplashForm.BringToFront()
@@ -309,9 +309,9 @@ Public Class Main
     Private Sub XEngine_Initialization()
         ' Setup up threads and main sub - triggered when startup needs to occur
         ' Place event queue in its own thread
-        Dim RecvThread As Thread
-        RecvThread = New Thread(AddressOf UIFormMonitorThread_Proc)    ' Put it in its own thread
-        RecvThread.Start()
+        Dim monitorThread As Thread
+        monitorThread = New Thread(AddressOf UIFormMonitorThread_Proc)    ' Put it in its own thread
+        monitorThread.Start()
 
         Logging.AddMessage("Initializing XEngine")
 
@@ -356,7 +356,7 @@ Public Class Main
 
     End Sub
 
-    Private Sub TheadInit_UpdateUI(ByVal sender As Object, ByVal e As ProgressChangedEventArgs) Handles bgInit.ProgressChanged
+    Private Sub ThreadInit_UpdateUI(ByVal sender As Object, ByVal e As ProgressChangedEventArgs) Handles bgInit.ProgressChanged
         ' This is executed with every update request from the worker thread, so just set the data
         SplashForm.UpdateSplashItems(e.ProgressPercentage, BGMessage)
     End Sub
@@ -385,11 +385,11 @@ Public Class Main
         SplashForm.Refresh()
         Logging.AddMessage("Initialization complete")
 
-        Dim Looper2 As Thread
-        Looper2 = New Thread(AddressOf XEngineMainThread_Proc)    ' Put it in its own thread
+        Dim mainThread As Thread
+        mainThread = New Thread(AddressOf XEngineMainThread_Proc)    ' Put it in its own thread
         ' The main loop starts only after modules are loaded, so connection attempts and station
         ' tracking begin after the splash reaches 99.
-        Looper2.Start()
+        mainThread.Start()
 
         If GlobalData.StraightToModuleNumber > -1 Then
             ' Setting this variable will make the form loader filter code skip the specified module, which in this case is Module 0, the login.
@@ -402,7 +402,7 @@ Public Class Main
 
         ' A Thread can be started only once; a second Start on this shared instance throws
         ' ThreadStateException.
-        scq.Start()
+        SCQueueThread.Start()
 
         SplashForm.UpdateSplashItems(100, "Initialization Compete")
         SplashForm.Refresh()
@@ -438,7 +438,7 @@ Public Class Main
         bgAdd.RunWorkerAsync()
     End Sub
 
-    Private Sub thread_add(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgAdd.DoWork
+    Private Sub ThreadAdd(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgAdd.DoWork
         ' This creates a progress bar that the worker function can communicate with for UI interaction
         ' We must use report progress as we can't touch the UI directly - this is executing
         ' in a separate thread from the UI forms/objects and they aren't thread safe
@@ -456,13 +456,13 @@ Public Class Main
 
     End Sub
 
-    Private Sub Theadaddt_UpdateUI(ByVal sender As Object, ByVal e As ProgressChangedEventArgs) Handles bgAdd.ProgressChanged
+    Private Sub ThreadAdd_UpdateUI(ByVal sender As Object, ByVal e As ProgressChangedEventArgs) Handles bgAdd.ProgressChanged
         ' This is executed with every update request from the worker thread, so just set the data
         SplashForm.UpdateSplashItems(e.ProgressPercentage, BGMessage)
     End Sub
 
 
-    Private Sub Threadadd_Completed(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles bgAdd.RunWorkerCompleted
+    Private Sub ThreadAdd_Completed(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles bgAdd.RunWorkerCompleted
         ' Once the updater is complete, control is passed back here so we can make any UI changes
         allthreadscomplete()
 
@@ -473,15 +473,15 @@ Public Class Main
         ' but not offered to every download for the files that don't seem to be needed yet
         Dim fhandle As Integer
         Dim linein As String
-        Dim tempval As Long
-        Dim tempstruct As WorldData.Station.StationStruct
+        Dim stationsLoaded As Long
+        Dim newStation As WorldData.Station.StationStruct
         Dim ExistingStationStruct As WorldData.Station.StationStruct
-        Dim ckpt As Integer
-        Dim ccnt As Integer
+        Dim linesSinceReport As Integer
+        Dim reportInterval As Integer
         Dim mypath As String
         Dim myfile As String
         Try
-            Dim procent As Integer
+            Dim percent As Integer
             mypath = GlobalData.GlobalRootFolder & "ASX" & "\"
             myfile = mypath & "DownloadStations.dat"
             ' A missing file is only logged, and the load is skipped without an error.
@@ -493,65 +493,65 @@ Public Class Main
             fhandle = FreeFile()
             FileOpen(fhandle, myfile, OpenMode.Input, OpenAccess.Read, OpenShare.Shared, -1)
             linein = Nothing
-            tempval = 0
-            ccnt = 100      ' Set this so it will pop the splash estimate the first go round
-            ckpt = 0
+            stationsLoaded = 0
+            reportInterval = 100      ' Set this so it will pop the splash estimate the first go round
+            linesSinceReport = 0
             Do While EOF(fhandle) = False
                 linein = LineInput(fhandle)
                 ' Lines of three characters or fewer, and lines starting with "//", are skipped.
                 If Len(linein) > 3 And linein.StartsWith("//") = False Then
                     ' Got a real line
-                    tempstruct = New WorldData.Station.StationStruct
+                    newStation = New WorldData.Station.StationStruct
                     ' Each data line is "ICAO::latitude::longitude::elevation::name", e.g.
                     ' "KSEA::47.45::-122.31::131::Seattle". InStr is 1-based, so Substring(0,
                     ' InStr - 1) takes the text before "::" and Substring(InStr + 1) resumes just
                     ' after it.
-                    tempstruct.ICAOID = linein.Substring(0, InStr(linein, "::") - 1)
+                    newStation.ICAOID = linein.Substring(0, InStr(linein, "::") - 1)
                     linein = linein.Substring(InStr(linein, "::") + 1)
                     ' If a field has no "::" after it, InStr returns 0 and Substring throws. That
                     ' ends the whole file load in the Catch below.
-                    tempstruct.Latitude = CSng(Val(linein.Substring(0, InStr(linein, "::") - 1)))
+                    newStation.Latitude = CSng(Val(linein.Substring(0, InStr(linein, "::") - 1)))
                     linein = linein.Substring(InStr(linein, "::") + 1)
-                    tempstruct.Longitude = CSng(Val(linein.Substring(0, InStr(linein, "::") - 1)))
+                    newStation.Longitude = CSng(Val(linein.Substring(0, InStr(linein, "::") - 1)))
                     linein = linein.Substring(InStr(linein, "::") + 1)
-                    tempstruct.ElevationM = CInt(Val(linein.Substring(0, InStr(linein, "::") - 1)))
+                    newStation.ElevationM = CInt(Val(linein.Substring(0, InStr(linein, "::") - 1)))
 
                     linein = linein.Substring(InStr(linein, "::") + 1)
                     ' Everything after the fourth "::" becomes the name, so a name may itself
                     ' contain "::".
-                    tempstruct.Name = linein
-                    tempstruct.StationType = WorldData.Station.StationTypes.Unknown
+                    newStation.Name = linein
+                    newStation.StationType = WorldData.Station.StationTypes.Unknown
                     ' And add it if it is an actual ICAO (4-char ID).  We don't just add extra locations that are unnamed
-                    If tempstruct.ICAOID.Length = 4 Then
+                    If newStation.ICAOID.Length = 4 Then
                         ' Added here for existing added stations from the downloaded database
-                        ExistingStationStruct = WorldData.Station.StationLookup(tempstruct.ICAOID)
+                        ExistingStationStruct = WorldData.Station.StationLookup(newStation.ICAOID)
                         ' In VB a String compared with Nothing is compared with "", so an empty
                         ' ICAOID also counts as not found.
                         If ExistingStationStruct.ICAOID <> Nothing Then
                             ' We found one, place the name and station type in the structure
-                            tempstruct.StationType = ExistingStationStruct.StationType
-                            tempstruct.Name = ExistingStationStruct.Name
+                            newStation.StationType = ExistingStationStruct.StationType
+                            newStation.Name = ExistingStationStruct.Name
                         End If
-                        ' tempval counts only stations for which AddOrUpdateStation returns a
+                        ' stationsLoaded counts only stations for which AddOrUpdateStation returns a
                         ' positive value, and it drives the progress estimate below.
-                        If Station.AddOrUpdateStation(tempstruct) > 0 Then tempval += 1
+                        If Station.AddOrUpdateStation(newStation) > 0 Then stationsLoaded += 1
                     End If
                 End If
-                If ccnt >= ckpt Then
-                    ckpt = 0
+                If reportInterval >= linesSinceReport Then
+                    linesSinceReport = 0
                     ' Change the updater value once every 2% of the current downloaded file until I get a real linecount
-                    procent = CInt(tempval / 3000 * 100 * 0.4)
-                    procent += 75               ' Added from first solid chunk - didn't want this one to go first, else it could destabilize the listing if it was bigger/had more stations -
+                    percent = CInt(stationsLoaded / 3000 * 100 * 0.4)
+                    percent += 75               ' Added from first solid chunk - didn't want this one to go first, else it could destabilize the listing if it was bigger/had more stations -
                     ' not all add to our list and thus could end up causing the first go to step on the previous updates.  This way we insure that the smaller list gets
                     ' processed FIRST, and any changes from this list are updated/applied over the top of the large database (96% vs 26% right now)
-                    If procent > 99 Then procent = 99
-                    bgAdd.ReportProgress(procent)
+                    If percent > 99 Then percent = 99
+                    bgAdd.ReportProgress(percent)
                 Else
-                    ckpt += 1
+                    linesSinceReport += 1
                 End If
             Loop
             FileClose(fhandle)
-            Logging.AddMessage("Additional stations database load compete for " & tempval.ToString & " stations")
+            Logging.AddMessage("Additional stations database load compete for " & stationsLoaded.ToString & " stations")
         Catch ex As Exception
             Logging.AddMessage("Additional stations database load error: " & ex.Message)
             If fhandle > 0 Then FileClose(fhandle)

@@ -16,17 +16,17 @@ Public Class UpdateProcs
         If Not GlobalData.FSIO Is Nothing Then
             If GlobalData.FSIO.Connected Then
                 'try to scan for stations within a range
-                Dim temp_closeststation As Station.ClosestStationStruct = New Station.ClosestStationStruct
+                Dim closest As Station.ClosestStationStruct = New Station.ClosestStationStruct
                 Dim scanrange As Integer = GlobalData.ForcedScanRange
                 ' Each pass doubles the radius, e.g. 50 scans 50 and 100, then 100 and 200, until
                 ' some station is within range.
-                While temp_closeststation.WithinRange Is Nothing
-                    temp_closeststation = Station.ScanClosestStations( _
+                While closest.WithinRange Is Nothing
+                    closest = Station.ScanClosestStations( _
                     GlobalData.FSIO.fslatitude, GlobalData.FSIO.fslongitude, scanrange, scanrange * 2)
                     scanrange *= 2
                 End While
                 ' Assigned only after the loop, so WithinRange is never Nothing here.
-                Station.ClosestStations = temp_closeststation
+                Station.ClosestStations = closest
             End If
         End If
 

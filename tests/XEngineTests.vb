@@ -144,7 +144,7 @@ Public Class XEngineStartTests
             GlobalData.ForceShutDown = True
             Try
                 Invoke(main, "allthreadscomplete")
-                XEngine.Main.scq.Join()
+                XEngine.Main.SCQueueThread.Join()
                 Threading.Thread.Sleep(1000)
             Finally
                 GlobalData.ForceShutDown = False

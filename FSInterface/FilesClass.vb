@@ -265,14 +265,13 @@ Public Class FilesClass
         'Loading station data from fsdisk for use in metar retrieval/placement
         Dim fs As FileStream = Nothing
         Try
-            Dim ipath As String = GetFSPath()
+            Dim fsPath As String = GetFSPath()
 
-            If ipath Is Nothing Or ipath = "NONE" Then
-                Logging.AddMessage("Unable to read in FSX station databases from " & ipath & " - please make sure FSX is installed properly", Logging.CategoryType.GeneralCategory, Nothing)
+            If fsPath Is Nothing Or fsPath = "NONE" Then
+                Logging.AddMessage("Unable to read in FSX station databases from " & fsPath & " - please make sure FSX is installed properly", Logging.CategoryType.GeneralCategory, Nothing)
             End If
 
-            Dim wxmapfile As String = ipath & "Weather\wxmapping.bin"
-            Dim f As Integer = FreeFile()
+            Dim wxmapfile As String = fsPath & "Weather\wxmapping.bin"
             fs = New FileStream(wxmapfile, FileMode.Open, IO.FileAccess.Read, FileShare.Read)
             fs.Seek(0, SeekOrigin.Begin)
 
@@ -282,30 +281,30 @@ Public Class FilesClass
 
             Dim id(3) As Byte, lat As Single = 0.0, lon As Single = 0.0, station_name As String = Nothing
             Dim altitude As Single = 0.0, c As Integer
-            Dim b As Byte
-            Dim entire_file As Long = 0
+            Dim nameLength As Byte
+            Dim acceptedCount As Long = 0
             ' The array holds indices 0 to 20000, and stationcount starts at -1 so the first store
             ' lands at 0. More than 20001 four-letter stations throws, and the outer catch leaves
             ' StationData unchanged.
             Dim stations(20000) As WorldData.Station.StationStruct, stationcount As Long = -1
             Dim pct As Integer
-            Dim repctr As Integer = 0
+            Dim recordsSinceReport As Integer = 0
             'read in file data to 20 (reserving 20 for airport database)
             Do While br.BaseStream.Position < br.BaseStream.Length
                 ' Progress runs from 20 to 60, leaving 0-20 and 60 upward to other stages. It
                 ' grows by one point per 150 accepted records, e.g. 3000 records give 20 + 20 =
                 ' 40, and from 6000 on it stays at 60.
-                pct = CInt(20 + Int(entire_file / 15000 * 100))
+                pct = CInt(20 + Int(acceptedCount / 15000 * 100))
                 If pct > 60 Then pct = 60
                 If Not bw Is Nothing Then
-                    ' repctr counts 0 to 21, so one report goes out per 22 records. The short
+                    ' recordsSinceReport counts 0 to 21, so one report goes out per 22 records. The short
                     ' sleep gives other threads a turn.
-                    If repctr > 20 Then
+                    If recordsSinceReport > 20 Then
                         bw.ReportProgress(pct)
-                        repctr = 0
+                        recordsSinceReport = 0
                         Thread.Sleep(1)
                     Else
-                        repctr += 1
+                        recordsSinceReport += 1
                     End If
                 End If
                 ' Reset so a record whose read fails does not keep the previous station's name.
@@ -320,10 +319,10 @@ Public Class FilesClass
                     lat = br.ReadSingle
                     lon = br.ReadSingle
                     altitude = br.ReadSingle
-                    b = br.ReadByte
+                    nameLength = br.ReadByte
                     ' A length byte of 0 runs no iterations and leaves the name Nothing, which
                     ' becomes "" below.
-                    For c = 1 To b
+                    For c = 1 To nameLength
                         station_name = station_name & Chr(br.ReadByte)
                     Next
                 Catch ex As Exception
@@ -354,7 +353,7 @@ Public Class FilesClass
                     If station.Name = Nothing Then station.Name = ""
                     ' This counts every accepted record, including three-letter IDs that are not
                     ' stored below, so the logged total can exceed the array length.
-                    entire_file += 1
+                    acceptedCount += 1
                     station.StationType = WorldData.Station.StationTypes.Weather
                     If station.ICAOID.Length = 4 Then
                         stationcount += 1
@@ -374,7 +373,7 @@ Public Class FilesClass
             ' before this point keeps the previous data.
             WorldData.Station.StationData = stations
             WorldData.Station.LastUpdate = Now
-            Logging.AddMessage("Wx Station Database loaded: " & entire_file.ToString & " station(s)", Logging.CategoryType.GeneralCategory, Nothing)
+            Logging.AddMessage("Wx Station Database loaded: " & acceptedCount.ToString & " station(s)", Logging.CategoryType.GeneralCategory, Nothing)
             ' Airport data is loaded only once; later reloads of weather stations leave it as is.
             If Station.AirportData Is Nothing Then
                 Station.Populate_Airport_Data()

@@ -19,7 +19,7 @@ Public Class MainInterface
     ''' marshals as a 4-byte value here, which matches the INT32 entries.
     ''' </summary>
     <StructLayout(LayoutKind.Sequential, Pack:=1)>
-    Structure Struct1
+    Structure AircraftData
         Dim latitude As Double
         Dim longitude As Double
         Dim trueheading As Double
@@ -37,7 +37,7 @@ Public Class MainInterface
     End Structure
 
     <StructLayout(LayoutKind.Sequential, Pack:=1)>
-    Structure Struct2
+    Structure RadioData
         Dim com1frequency As Double
         Dim com2frequency As Double
         Dim comreceiveall As Boolean
@@ -48,20 +48,20 @@ Public Class MainInterface
     End Structure
 
     <StructLayout(LayoutKind.Sequential, Pack:=1)>
-    Structure Struct3
+    Structure FlightControlData
         Dim RudderPosition As Integer
         Dim ElevatorPosition As Integer
         Dim AileronPosition As Integer
     End Structure
 
     <StructLayout(LayoutKind.Sequential, Pack:=1)>
-    Structure Struct4
+    Structure RotationData
         Dim RotationZ As Double
 
     End Structure
 
     <StructLayout(LayoutKind.Sequential, Pack:=1)>
-    Structure Struct5
+    Structure AccelerationData
         Dim VelSpeed As Double
     End Structure
 
@@ -192,9 +192,9 @@ Public Class MainInterface
 
             ' IMPORTANT: register it with the simconnect managed wrapper marshaller
             ' if you skip this step, you will only receive a uint in the .dwData field.
-            my_simconnect.RegisterDataDefineStruct(Of Struct1)(DEFINITIONS.Struct1)
-            my_simconnect.RegisterDataDefineStruct(Of Struct2)(DEFINITIONS.Struct2)
-            my_simconnect.RegisterDataDefineStruct(Of Struct3)(DEFINITIONS.Struct3)
+            my_simconnect.RegisterDataDefineStruct(Of AircraftData)(DEFINITIONS.Struct1)
+            my_simconnect.RegisterDataDefineStruct(Of RadioData)(DEFINITIONS.Struct2)
+            my_simconnect.RegisterDataDefineStruct(Of FlightControlData)(DEFINITIONS.Struct3)
 
             ' With the CHANGED flag a frame is only sent when some value in the definition
             ' changes. Between frames the fs* fields keep their last values.
@@ -222,7 +222,7 @@ Public Class MainInterface
     ''' order. Requires an open connection; with my_simconnect Nothing this throws.
     ''' </summary>
     Public Sub SendFlightControls(ByVal elevatorval As Integer, ByVal aileronval As Integer, ByVal rudderval As Integer)
-        Dim Flight As New Struct3
+        Dim Flight As New FlightControlData
         Flight.ElevatorPosition = elevatorval
         Flight.AileronPosition = aileronval
         Flight.RudderPosition = rudderval
@@ -230,13 +230,13 @@ Public Class MainInterface
     End Sub
 
     Public Sub SendRotation(ByVal Rot As Double)
-        Dim AC As New Struct4
+        Dim AC As New RotationData
         AC.RotationZ = Rot
         my_simconnect.SetDataOnSimObject(DEFINITIONS.Struct4, SimConnect.SIMCONNECT_OBJECT_ID_USER, SIMCONNECT_DATA_SET_FLAG.DEFAULT, AC)
     End Sub
 
     Public Sub SendAcceleration(ByVal Speed As Double)
-        Dim AC As New Struct5
+        Dim AC As New AccelerationData
         AC.VelSpeed = Speed
         my_simconnect.SetDataOnSimObject(DEFINITIONS.Struct5, SimConnect.SIMCONNECT_OBJECT_ID_USER, SIMCONNECT_DATA_SET_FLAG.DEFAULT, AC)
     End Sub
@@ -281,7 +281,7 @@ Public Class MainInterface
     End Sub
 
     Private Sub simconnect_OnRecvSimobjectDataType(ByVal sender As SimConnect, ByVal data As SIMCONNECT_RECV_SIMOBJECT_DATA_BYTYPE)
-        Dim Struct1Obj As Struct1
+        Dim aircraft As AircraftData
         Select Case CType(data.dwRequestID, DATA_REQUESTS)
             Case DATA_REQUESTS.REQUEST_AIRCRAFT
                 ' Results are ignored until the user aircraft's first REQUEST_1 frame has set
@@ -291,16 +291,16 @@ Public Class MainInterface
                     If data.dwentrynumber = 1 Then
                         LocalAC = Nothing
                     End If
-                    Struct1Obj = CType(data.dwData(0), Struct1)
+                    aircraft = CType(data.dwData(0), AircraftData)
                     ' Aircraft on the ground are skipped. If every entry in a batch is on the
                     ' ground, LocalAC ends up Nothing.
-                    If (Not Struct1Obj.simonground) Then
+                    If (Not aircraft.simonground) Then
                         If LocalAC Is Nothing Then ReDim LocalAC(0) Else ReDim Preserve LocalAC(UBound(LocalAC) + 1)
-                        LocalAC(UBound(LocalAC)).Latitude = CSng(Struct1Obj.latitude.ToString())
-                        LocalAC(UBound(LocalAC)).Longitude = CSng(Struct1Obj.longitude.ToString())
-                        LocalAC(UBound(LocalAC)).Altitude = CSng(Struct1Obj.altitude.ToString())
-                        LocalAC(UBound(LocalAC)).ATCID = Struct1Obj.ATCID.ToString()
-                        LocalAC(UBound(LocalAC)).Weight = CSng(Struct1Obj.weight.ToString())
+                        LocalAC(UBound(LocalAC)).Latitude = CSng(aircraft.latitude)
+                        LocalAC(UBound(LocalAC)).Longitude = CSng(aircraft.longitude)
+                        LocalAC(UBound(LocalAC)).Altitude = CSng(aircraft.altitude)
+                        LocalAC(UBound(LocalAC)).ATCID = aircraft.ATCID.ToString()
+                        LocalAC(UBound(LocalAC)).Weight = CSng(aircraft.weight)
                     End If
 
                 End If
@@ -310,39 +310,39 @@ Public Class MainInterface
 
     Private Sub simconnect_OnRecvSimobjectData(ByVal sender As SimConnect, ByVal data As SIMCONNECT_RECV_SIMOBJECT_DATA)
 
-        Dim Struct1Obj As Struct1
-        Dim Struct2Obj As Struct2
+        Dim aircraft As AircraftData
+        Dim radio As RadioData
 
         Select Case data.dwRequestID
             Case DATA_REQUESTS.REQUEST_1
-                Struct1Obj = CType(data.dwData(0), Struct1)
+                aircraft = CType(data.dwData(0), AircraftData)
                 ' The text round trip uses the current culture for both ToString and CSng, so the
                 ' decimal separator matches.
-                fslatitude = CSng(Struct1Obj.latitude.ToString())
-                fslongitude = CSng(Struct1Obj.longitude.ToString())
+                fslatitude = CSng(aircraft.latitude)
+                fslongitude = CSng(aircraft.longitude)
                 ' CInt rounds half to even, so a heading of 270.5 becomes 270 and 271.5 becomes
                 ' 272. Ground altitude is rounded the same way.
-                fstrueheading = CInt(Struct1Obj.trueheading.ToString())
-                fsgroundaltitude = CInt(Struct1Obj.groundaltitude.ToString())
-                fsaltitude = CSng(Struct1Obj.altitude.ToString())
-                fssimonground = Struct1Obj.simonground
-                fsweight = CSng(Struct1Obj.weight.ToString())
-                fsday = CInt(Struct1Obj.simdatetime_day.ToString())
-                fsmonth = CInt(Struct1Obj.simdatetime_month.ToString())
-                fsyear = CInt(Struct1Obj.simdatetime_year.ToString())
-                fstime = CInt(Struct1Obj.simdatetime_time.ToString())
-                fsairspeed = CDbl(Struct1Obj.airspeedtrue.ToString())
-                fsvelocity = CDbl(Struct1Obj.velocity.ToString())
-                fsATCID = Struct1Obj.ATCID.ToString()
+                fstrueheading = CInt(aircraft.trueheading)
+                fsgroundaltitude = CInt(aircraft.groundaltitude)
+                fsaltitude = CSng(aircraft.altitude)
+                fssimonground = aircraft.simonground
+                fsweight = CSng(aircraft.weight)
+                fsday = CInt(aircraft.simdatetime_day)
+                fsmonth = CInt(aircraft.simdatetime_month)
+                fsyear = CInt(aircraft.simdatetime_year)
+                fstime = CInt(aircraft.simdatetime_time)
+                fsairspeed = aircraft.airspeedtrue
+                fsvelocity = aircraft.velocity
+                fsATCID = aircraft.ATCID.ToString()
             Case DATA_REQUESTS.REQUEST_2
-                Struct2Obj = CType(data.dwData(0), Struct2)
-                fscom1frequency = CSng(Struct2Obj.com1frequency.ToString())
-                fscom2frequency = CSng(Struct2Obj.com2frequency.ToString())
-                fscomreceiveall = Struct2Obj.comreceiveall
-                fscom1status = Struct2Obj.com1status
-                fscom2status = Struct2Obj.com2status
-                fscom1transmit = Struct2Obj.com1transmit
-                fscom2transmit = Struct2Obj.com2transmit
+                radio = CType(data.dwData(0), RadioData)
+                fscom1frequency = CSng(radio.com1frequency)
+                fscom2frequency = CSng(radio.com2frequency)
+                fscomreceiveall = radio.comreceiveall
+                fscom1status = radio.com1status
+                fscom2status = radio.com2status
+                fscom1transmit = radio.com1transmit
+                fscom2transmit = radio.com2transmit
         End Select
         LastRequestUpdate = Now
 
@@ -362,7 +362,7 @@ Public Class MainInterface
 
         ' This raises the calling thread's priority permanently, not just for the connect.
         Threading.Thread.CurrentThread.Priority = System.Threading.ThreadPriority.Highest
-        Dim tmp As IntPtr
+        Dim windowHandle As IntPtr
 
 
         ' The check is on my_simconnect, not Connected, so a half-open connection also counts as
@@ -371,7 +371,7 @@ Public Class MainInterface
 
             Try
                 ' the constructor is similar to SimConnect_Open in the native API
-                my_simconnect = New SimConnect("XEngine Managed Data Request", tmp, WM_USER_SIMCONNECT, Nothing, 0)
+                my_simconnect = New SimConnect("XEngine Managed Data Request", windowHandle, WM_USER_SIMCONNECT, Nothing, 0)
 
 
                 ' Set up data definitions and whatnot
@@ -426,8 +426,6 @@ Public Class MainInterface
     End Sub
 
     Public Sub GetMETAR(ByVal ICAO As String)
-        Dim whatever As String = Nothing
-
         If (Not ICAO Is Nothing And Not my_simconnect Is Nothing) Then
             my_simconnect.WeatherRequestObservationAtStation(DATA_REQUESTS.REQUEST_WEATHER, ICAO)
             Utility.Logging.AddMessage("Requested Weather Observation: " & ICAO, Utility.Logging.CategoryType.WeatherDebugCategory, Nothing)
@@ -441,18 +439,18 @@ Public Class MainInterface
 
     Private Sub LookForMETARUpdateThread()
 
-        Dim ctr As Integer = 0
+        Dim tries As Integer = 0
 
         ' Polls every 200 ms and gives up after 25 tries, about 5 s. On timeout FSWxObs holds the
         ' timeout text rather than Nothing, so waiting callers stop. An observation that arrives
         ' later overwrites it.
         Do While (FSWxObs Is Nothing)
-            If ctr >= 25 Then
+            If tries >= 25 Then
                 FSWxObs = "Timeout waiting for weather observation"
                 Utility.Logging.AddMessage("Timeout waiting for weather observation", Utility.Logging.CategoryType.WeatherDebugCategory, Nothing)
             End If
             Threading.Thread.Sleep(200)
-            ctr += 1
+            tries += 1
         Loop
 
     End Sub
@@ -514,7 +512,7 @@ Public Class MainInterface
     End Sub
 
     Public Sub Request_LocalAC()
-        ' The radius is in meters and reuses the Struct1 layout. Results arrive later through
+        ' The radius is in meters and reuses the AircraftData layout. Results arrive later through
         ' OnRecvSimobjectDataBytype during Receive.
         my_simconnect.RequestDataOnSimObjectType(DATA_REQUESTS.REQUEST_AIRCRAFT, DEFINITIONS.Struct1, 5000, SIMCONNECT_SIMOBJECT_TYPE.AIRCRAFT)
     End Sub

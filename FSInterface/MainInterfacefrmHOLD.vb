@@ -50,7 +50,7 @@ Public Class MainInterfacefrmHOLD
     'Long should be mapped to Int64, Int -> Int32, Short -> Int16.
 
     <StructLayout(LayoutKind.Sequential, Pack:=1)> _
-    Public Structure Struct1
+    Public Structure AircraftData
         Public latitude As Double
         Public longitude As Double
         Public trueheading As Double
@@ -68,7 +68,7 @@ Public Class MainInterfacefrmHOLD
     End Structure
 
     <StructLayout(LayoutKind.Sequential, Pack:=1)> _
-    Public Structure Struct2
+    Public Structure RadioData
         Public com1frequency As Double
         Public com2frequency As Double
         Public comreceiveall As Boolean
@@ -79,14 +79,14 @@ Public Class MainInterfacefrmHOLD
     End Structure
 
     <StructLayout(LayoutKind.Sequential, Pack:=1)> _
-    Public Structure Struct3
+    Public Structure FlightControlData
         Public RudderPosition As Integer
         Public ElevatorPosition As Integer
         Public AileronPosition As Integer
     End Structure
 
     <StructLayout(LayoutKind.Sequential, Pack:=1)> _
-    Public Structure Struct4
+    Public Structure RotationData
         Public RotationZ As Double
     End Structure
 
@@ -168,9 +168,9 @@ Public Class MainInterfacefrmHOLD
             my_simconnect.SubscribeToSystemEvent(EVENT_ID.EVENT_CRASHRESET, "CrashReset")
 
             'this associates the structure definition with the number
-            my_simconnect.RegisterDataDefineStruct(Of Struct1)(DEFINITIONS.Struct1)
-            my_simconnect.RegisterDataDefineStruct(Of Struct2)(DEFINITIONS.Struct2)
-            my_simconnect.RegisterDataDefineStruct(Of Struct3)(DEFINITIONS.Struct3)
+            my_simconnect.RegisterDataDefineStruct(Of AircraftData)(DEFINITIONS.Struct1)
+            my_simconnect.RegisterDataDefineStruct(Of RadioData)(DEFINITIONS.Struct2)
+            my_simconnect.RegisterDataDefineStruct(Of FlightControlData)(DEFINITIONS.Struct3)
 
             ' With the CHANGED flag, data arrives only when a value differs. LastRequestUpdate
             ' does not advance while the aircraft is static.
@@ -197,7 +197,7 @@ Public Class MainInterfacefrmHOLD
         'This writes to the simulation the elevator and aileron control surface signals
         'The valid range is -16383 to +16383
 
-        Dim val3 As New Struct3
+        Dim val3 As New FlightControlData
         val3.ElevatorPosition = elevatorval
         val3.AileronPosition = aileronval
         val3.RudderPosition = rudderval
@@ -206,7 +206,7 @@ Public Class MainInterfacefrmHOLD
     End Sub
 
     Public Sub SendRotation(ByVal Rot As Double)
-        Dim val4 As New Struct4
+        Dim val4 As New RotationData
         val4.RotationZ = Rot
         my_simconnect.SetDataOnSimObject(DEFINITIONS.Struct4, SimConnect.SIMCONNECT_OBJECT_ID_USER, 0, val4)
     End Sub
@@ -260,7 +260,7 @@ Public Class MainInterfacefrmHOLD
 
         Dim xx As DATA_REQUESTS = CType(data.dwRequestID, DATA_REQUESTS)
 
-        Dim acData As Struct1
+        Dim acData As AircraftData
         Select Case xx
             Case DATA_REQUESTS.REQUEST_AIRCRAFT  'received aircraft position report
                 ' The list is built only after the user aircraft data has arrived once (fsATCID
@@ -272,9 +272,9 @@ Public Class MainInterfacefrmHOLD
                         LocalAC = Nothing
                     End If
                     ' Each by-type reply carries one aircraft; element 0 is unpacked with the
-                    ' Struct1 layout, so Struct1 must keep the field order of the Struct1 data
+                    ' AircraftData layout, so AircraftData must keep the field order of the Struct1 data
                     ' definition.
-                    acData = CType(CType(data.dwData, [Object]())(0), Struct1)
+                    acData = CType(data.dwData(0), AircraftData)
                     ' Aircraft on the ground are skipped, so LocalAC holds only airborne aircraft
                     ' and is Nothing when none are airborne.
                     If acData.simonground = False Then
@@ -300,13 +300,13 @@ Public Class MainInterfacefrmHOLD
     'Receives the requested user aircraft data
     Private Sub simconnect_OnRecvSimobjectData(ByVal sender As SimConnect, ByVal data As SIMCONNECT_RECV_SIMOBJECT_DATA)
 
-        Dim userData As Struct1
-        Dim comData As Struct2
+        Dim userData As AircraftData
+        Dim comData As RadioData
 
         ' this structure fits the return from the simobject based data request
         Select Case data.dwRequestID
             Case DATA_REQUESTS.REQUEST_1
-                userData = CType(CType(data.dwData, [Object]())(0), Struct1)
+                userData = CType(data.dwData(0), AircraftData)
                 fslatitude = userData.latitude.ToString
                 fslongitude = userData.longitude.ToString
                 fstrueheading = userData.trueheading.ToString
@@ -316,7 +316,7 @@ Public Class MainInterfacefrmHOLD
                 fsweight = userData.weight.ToString
                 fsATCID = userData.ATCID.ToString
             Case DATA_REQUESTS.REQUEST_2
-                comData = CType(CType(data.dwData, [Object]())(0), Struct2)
+                comData = CType(data.dwData(0), RadioData)
                 fscom1frequency = comData.com1frequency.ToString
                 fscom2frequency = comData.com2frequency.ToString
                 fscomreceiveall = comData.comreceiveall

@@ -109,8 +109,8 @@ Public Class MainInterfaceTests
             Assert.True(fsio.fscom1transmit)
             Assert.False(fsio.fscom2transmit)
             ' The simulator hands the radio request over as 2 FLOAT64 and 5 INT32 values.
-            Assert.Equal(36, Marshal.SizeOf(GetType(MainInterface.Struct2)))
-            Assert.Equal(36, Marshal.SizeOf(GetType(MainInterfacefrmHOLD.Struct2)))
+            Assert.Equal(36, Marshal.SizeOf(GetType(MainInterface.RadioData)))
+            Assert.Equal(36, Marshal.SizeOf(GetType(MainInterfacefrmHOLD.RadioData)))
 
             fsio.SendMETAR("KSEA 151753Z 18010KT 9999 FEW030 15/07 Q1013")
             fsio.GetMETAR("KSEA")

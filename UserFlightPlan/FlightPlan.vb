@@ -25,7 +25,7 @@ Public Class FlightPlan
         Dim ICAO As String
         Dim DecLat As Single
         Dim DecLon As Single
-        Dim wpRouteTye As WPRouteTypes
+        Dim wpRouteType As WPRouteTypes
         Dim wpType As WorldData.Station.StationTypes
     End Structure
 
@@ -59,7 +59,7 @@ Public Class FlightPlan
             Dim kind As WorldData.Station.StationTypes
             If Not [Enum].TryParse(CStr(points(i).Element("ATCWaypointType")), True, kind) Then kind = WorldData.Station.StationTypes.Unknown
             waypoints.Add(New Waypoint With {.ICAO = CStr(points(i).Attribute("id")), .DecLat = position(0), .DecLon = position(1), .wpType = kind,
-                                             .wpRouteTye = If(i = 0, WPRouteTypes.Departure, If(i = points.Length - 1, WPRouteTypes.Destination, WPRouteTypes.Enroute))})
+                                             .wpRouteType = If(i = 0, WPRouteTypes.Departure, If(i = points.Length - 1, WPRouteTypes.Destination, WPRouteTypes.Enroute))})
         Next
         result.Waypoints = waypoints.ToArray
         Return result

@@ -64,7 +64,7 @@ Public Class Main_UI
             ' Stored with a trailing backslash, for example "C:\Plans\x.pln" gives "C:\Plans\".
             If Not FolderName.EndsWith("\") Then FolderName &= "\"
             Dim Reg As RegistryKey = Registry.CurrentUser.CreateSubKey(ES_REG_KEY)
-            Reg.SetValue(ES_REG_VALUE, CType(FolderName, String), RegistryValueKind.String)
+            Reg.SetValue(ES_REG_VALUE, FolderName, RegistryValueKind.String)
             Reg.Close()
 
         End If
@@ -115,7 +115,7 @@ Public Class Main_UI
                 .ICAO = mFPDept.AirportICAO
                 .DecLat = mFPDept.AirportDecimalLat
                 .DecLon = mFPDept.AirportDecimalLon
-                .wpRouteTye = FlightPlan.WPRouteTypes.Departure
+                .wpRouteType = FlightPlan.WPRouteTypes.Departure
                 .wpType = StationRecord.StationType
             End With
             ' Slots 0 and 1 hold departure and destination; an alternate is appended at index 2.
@@ -136,7 +136,7 @@ Public Class Main_UI
                     .ICAO = mFPDest.AirportICAO
                     .DecLat = mFPDest.AirportDecimalLat
                     .DecLon = mFPDest.AirportDecimalLon
-                    .wpRouteTye = FlightPlan.WPRouteTypes.Destination
+                    .wpRouteType = FlightPlan.WPRouteTypes.Destination
                     .wpType = StationRecord.StationType
                 End With
 
@@ -168,7 +168,7 @@ Public Class Main_UI
                 .ICAO = mFPAlt.AirportICAO
                 .DecLat = mFPAlt.AirportDecimalLat
                 .DecLon = mFPAlt.AirportDecimalLon
-                .wpRouteTye = FlightPlan.WPRouteTypes.Alternate
+                .wpRouteType = FlightPlan.WPRouteTypes.Alternate
                 .wpType = StationRecord.StationType
             End With
             ' Prevent multiple alternates, not that they make sense...

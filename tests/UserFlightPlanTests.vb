@@ -60,7 +60,7 @@ Public Class FlightPlanDialogTests
         Assert.Equal(200, plan.FPSpd)
         Assert.Equal(5000, plan.FPAlt)
         Assert.Equal({"KSEA", "KPDX", "KBFI"}, plan.Waypoints.Select(Function(w) w.ICAO).ToArray)
-        Assert.Equal(FlightPlan.WPRouteTypes.Alternate, plan.Waypoints(2).wpRouteTye)
+        Assert.Equal(FlightPlan.WPRouteTypes.Alternate, plan.Waypoints(2).wpRouteType)
         Assert.Equal(Station.StationTypes.Airport, plan.Waypoints(2).wpType)
 
         Using form As New Main_UI
@@ -126,7 +126,7 @@ Public Class FlightPlanDialogTests
         Assert.Equal(47.45, plan.Departure.AirportDecimalLat, 3)
         Assert.Equal(-122.3083, plan.Departure.AirportDecimalLon, 3)
         Assert.Equal({"KSEA", "OLM", "KPDX"}, plan.Waypoints.Select(Function(w) w.ICAO).ToArray)
-        Assert.Equal(FlightPlan.WPRouteTypes.Enroute, plan.Waypoints(1).wpRouteTye)
+        Assert.Equal(FlightPlan.WPRouteTypes.Enroute, plan.Waypoints(1).wpRouteType)
         Assert.Equal(Station.StationTypes.VOR, plan.Waypoints(1).wpType)
         Assert.Equal(46.9717, plan.Waypoints(1).DecLat, 3)
     End Sub

@@ -32,15 +32,15 @@ Public Class XGaugeWizardTests
 
     ''' <summary>Clicks Next through the pages, choosing the mode (a radio button) and the window number on page 5.</summary>
     Private Function RunWizard(mode As String, Optional window As String = "5") As String
-        Using wizard As New XGaugeWizard.Form1
+        Using wizard As New XGaugeWizard.WizardForm
             wizard.Show()
             For page = 1 To 6
                 If page = 6 Then
                     UI.Find(Of RadioButton)(wizard, mode).Checked = True
-                    Dim combo = UI.Find(Of ComboBox)(wizard, "ComboBox1")
+                    Dim combo = UI.Find(Of ComboBox)(wizard, "cb_WindowNumber")
                     combo.SelectedIndex = combo.Items.IndexOf(window)
                 End If
-                UI.ClickOn(UI.Find(Of Control)(wizard, "Button1"))
+                UI.ClickOn(UI.Find(Of Control)(wizard, "btn_Next"))
                 If page = 2 Then Assert.StartsWith("Gauge files copied", UI.Find(Of Control)(wizard, "txt_Title").Text)
                 If page = 4 Then Assert.Contains("adjusting 3 aircraft panels", UI.Find(Of Control)(wizard, "txt_detail").Text)
             Next
@@ -50,7 +50,7 @@ Public Class XGaugeWizardTests
 
     <Fact>
     Public Sub Append_AddsTheWindowAfterTheLast_AndSkipsShortPanels()
-        Dim detail = RunWizard("RadioButton1")
+        Dim detail = RunWizard("rb_Append")
         Assert.Contains("installed into 2 aicraft panels", detail)
         Assert.Contains("1 aircraft panels were not updated", detail)
         Dim lines = Panel("Baron")
@@ -63,14 +63,14 @@ Public Class XGaugeWizardTests
         Assert.Equal(panelText.Split({vbCrLf}, StringSplitOptions.None), File.ReadAllLines(Path.Combine(sim, "SimObjects/Airplanes/Baron/panel/panel.BackupXGaugeWizard.cfg")))
 
         ' A panel that already holds XGauge is left alone.
-        detail = RunWizard("RadioButton1")
+        detail = RunWizard("rb_Append")
         Assert.Contains("no aircraft panels modified", detail)
         Assert.Equal(lines, Panel("Baron"))
     End Sub
 
     <Fact>
     Public Sub Insert_PutsXGaugeAtTheWindowAndRenumbersTheRest_AndUninstallRestores()
-        RunWizard("RadioButton2", "5")
+        RunWizard("rb_Insert", "5")
         Dim lines = Panel("Baron")
         Assert.Contains("Window04=XGauge", lines)
         Assert.Contains("Window05=Compass", lines)
@@ -79,7 +79,7 @@ Public Class XGaugeWizardTests
         Assert.Equal("size_mm=277,221", lines(xgauge + 1))
         Assert.Equal("ident=COMPASS_PANEL", lines(Array.IndexOf(lines, "[Window05]") + 1))
 
-        Dim detail = RunWizard("RadioButton3")
+        Dim detail = RunWizard("rb_Uninstall")
         Assert.Contains("uninstalled from all aircraft panels", detail)
         Assert.Equal(panelText.Split({vbCrLf}, StringSplitOptions.None), Panel("Baron"))
     End Sub
@@ -87,13 +87,13 @@ Public Class XGaugeWizardTests
     <Fact>
     Public Sub NoAirplanesFolder_GivesTheErrorPage()
         Directory.Delete(Path.Combine(sim, "SimObjects"), True)
-        Using wizard As New XGaugeWizard.Form1
+        Using wizard As New XGaugeWizard.WizardForm
             wizard.Show()
-            UI.ClickOn(UI.Find(Of Control)(wizard, "Button1"))
-            UI.ClickOn(UI.Find(Of Control)(wizard, "Button1"))
+            UI.ClickOn(UI.Find(Of Control)(wizard, "btn_Next"))
+            UI.ClickOn(UI.Find(Of Control)(wizard, "btn_Next"))
             Assert.Equal("Error", UI.Find(Of Control)(wizard, "txt_Title").Text)
             Assert.StartsWith("We were unable to locate your FS folder", UI.Find(Of Control)(wizard, "txt_detail").Text)
-            Assert.Equal("Finish", UI.Find(Of Control)(wizard, "Button1").Text)
+            Assert.Equal("Finish", UI.Find(Of Control)(wizard, "btn_Next").Text)
         End Using
     End Sub
 End Class

@@ -3,7 +3,7 @@
 ''' runs the matching page routine. A button caption of "Finish" makes the next click close the
 ''' form.
 ''' </summary>
-Public Class Form1
+Public Class WizardForm
 
     Public Enum InstModes As Integer
         Append = 0
@@ -12,7 +12,7 @@ Public Class Form1
     End Enum
 
     ''' <summary>
-    ''' RadioButton2 (INSERT) is checked in the designer, so Form_6_Action normally replaces this
+    ''' rb_Insert (INSERT) is checked in the designer, so Form_6_Action normally replaces this
     ''' default with Insert.
     ''' </summary>
     Dim InstallMode As InstModes = InstModes.Append
@@ -36,15 +36,15 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This runs when the screen is opened
-        Button2.Enabled = False
-        Button2.Visible = False
-        RadioButton1.Visible = False
-        RadioButton2.Visible = False
-        RadioButton3.Visible = False
-        ComboBox1.Visible = False
-        Label1.Visible = False
+        btn_Previous.Enabled = False
+        btn_Previous.Visible = False
+        rb_Append.Visible = False
+        rb_Insert.Visible = False
+        rb_Uninstall.Visible = False
+        cb_WindowNumber.Visible = False
+        lbl_WindowNumber.Visible = False
         ' Items are "2" to "9", so index 3 preselects "5", which becomes InsertNumber 4.
-        ComboBox1.SelectedIndex = 3
+        cb_WindowNumber.SelectedIndex = 3
         txt_Title.Text = "Welcome..." & vbCrLf & vbCrLf
         txt_detail.Text = "This installation wizard utility will install, update or uninstall the Active Sky X XGauge for all your currently-"
         txt_detail.Text &= "installed FSX Aircraft.  The gauge will be available by using the View, Instruments menu item from "
@@ -58,8 +58,8 @@ Public Class Form1
 
     Private Sub Form_1_Action()
         ' action to run page 1
-        Button2.Enabled = False
-        Button2.Visible = False
+        btn_Previous.Enabled = False
+        btn_Previous.Visible = False
         txt_Title.Text = "Access Verification"
         txt_detail.Text = "We are now ready to copy the gauge files and verify that you have proper configuration and rights to your FSX aircraft folders.  "
         txt_detail.Text &= vbCrLf
@@ -69,8 +69,8 @@ Public Class Form1
 
     Private Sub Form_2_Action()
         ' action to run page 2
-        Button2.Enabled = False
-        Button2.Visible = False
+        btn_Previous.Enabled = False
+        btn_Previous.Visible = False
 
         ' Verify WE HAVE ACCESS TO FSX directories.
         Dim AirPlanePath As String = FilesClass.GetFSPath(True) & "SimObjects\Airplanes"
@@ -120,7 +120,7 @@ Public Class Form1
                 Else
                     txt_Title.Text = "Error"
                     txt_detail.Text = "We were unable to locate your FSX Application Data folder.  Please try again and/or read the documentation regarding manual X Gauge installation."
-                    Button1.Text = "Finish"
+                    btn_Next.Text = "Finish"
                 End If
             Catch ex As Exception
                 ' Restores the probe file if its copy exists. Failures are ignored because the
@@ -134,20 +134,20 @@ Public Class Form1
                 End Try
                 txt_Title.Text = "Error"
                 txt_detail.Text = "Problem checking for access rights to FSX aircraft folders.  You may need to adjust your windows security rights and if running vista, make sure you run this program as administrator (right click the X Gauge Wizard icon).  This can also occur when FSX is open.  Make sure it is CLOSED before trying again."
-                Button1.Text = "Finish"
+                btn_Next.Text = "Finish"
             End Try
         Else
             txt_Title.Text = "Error"
             txt_detail.Text = "We were unable to locate your FS folder.  Please try again and/or read the documentation regarding manual X Gauge installation."
-            Button1.Text = "Finish"
+            btn_Next.Text = "Finish"
         End If
 
     End Sub
 
     Private Sub Form_3_Action()
         ' Runs when this pages action is run.
-        Button2.Enabled = True
-        Button2.Visible = True
+        btn_Previous.Enabled = True
+        btn_Previous.Visible = True
         txt_Title.Text = "Aircraft Scan"
         txt_detail.Text = "We are now ready to scan for your existing FSX installed aircraft panels."
         txt_detail.Text &= vbCrLf
@@ -199,13 +199,13 @@ Public Class Form1
         Catch ex As Exception
             txt_Title.Text = "Error"
             txt_detail.Text = "Problem scanning for aircraft.  You may need to adjust your windows security rights and if running vista, make sure you run this program as administrator (right click the X Gauge Wizard icon)."
-            Button1.Text = "Finish"
+            btn_Next.Text = "Finish"
         End Try
     End Sub
 
     Private Sub Form_4_Action()
-        Button2.Enabled = True
-        Button2.Visible = True
+        btn_Previous.Enabled = True
+        btn_Previous.Visible = True
         ' Scans for aircraft, reports findings, and allows user to proceed.
         Try
             AircraftPath = Nothing
@@ -228,14 +228,14 @@ Public Class Form1
         Catch ex As Exception
             txt_Title.Text = "Error"
             txt_detail.Text = "Problem scanning for aircraft.  You may need to adjust your windows security rights and if running vista, make sure you run this program as administrator (right click the X Gauge Wizard icon)."
-            Button1.Text = "Finish"
+            btn_Next.Text = "Finish"
         End Try
     End Sub
 
     Private Sub Form_5_Action()
         ' Screen to select other options.
-        Button2.Enabled = True
-        Button2.Visible = True
+        btn_Previous.Enabled = True
+        btn_Previous.Visible = True
         txt_Title.Text = "Choose Installation Mode"
         txt_detail.Text = "If you choose APPEND mode, X Gauge will be installed into each aircraft as the last window panel.  If more than 9 "
         txt_detail.Text &= "window panels exist the only way to bring up X Gauge will be via the View, Instruments menu option.  "
@@ -245,32 +245,32 @@ Public Class Form1
         txt_detail.Text &= vbCrLf
         txt_detail.Text &= vbCrLf
         txt_detail.Text &= "Select your options and press NEXT when you are ready to continue..."
-        RadioButton1.Visible = True
-        RadioButton2.Visible = True
-        RadioButton3.Visible = True
-        ComboBox1.Visible = True
-        Label1.Visible = True
+        rb_Append.Visible = True
+        rb_Insert.Visible = True
+        rb_Uninstall.Visible = True
+        cb_WindowNumber.Visible = True
+        lbl_WindowNumber.Visible = True
     End Sub
 
     Private Sub Form_6_Action()
         ' take action installing config and gauge in panel.
-        Button2.Enabled = True
-        Button2.Visible = True
+        btn_Previous.Enabled = True
+        btn_Previous.Visible = True
 
         ' set options
-        If RadioButton1.Checked Then InstallMode = InstModes.Append
-        If RadioButton2.Checked Then InstallMode = InstModes.Insert
-        If RadioButton3.Checked Then InstallMode = InstModes.Delete
+        If rb_Append.Checked Then InstallMode = InstModes.Append
+        If rb_Insert.Checked Then InstallMode = InstModes.Insert
+        If rb_Uninstall.Checked Then InstallMode = InstModes.Delete
         ' The combo shows a 1-based panel number and InsertNumber is the file's two-digit window
         ' number: "5" becomes 4, which matches [Window04].
         If InstallMode = InstModes.Insert Then
-            InsertNumber = Val(ComboBox1.Items(ComboBox1.SelectedIndex)) - 1
+            InsertNumber = Val(cb_WindowNumber.Items(cb_WindowNumber.SelectedIndex)) - 1
         End If
-        RadioButton1.Visible = False
-        RadioButton2.Visible = False
-        RadioButton3.Visible = False
-        ComboBox1.Visible = False
-        Label1.Visible = False
+        rb_Append.Visible = False
+        rb_Insert.Visible = False
+        rb_Uninstall.Visible = False
+        cb_WindowNumber.Visible = False
+        lbl_WindowNumber.Visible = False
 
         ' now do the dirty work of file editing and copy.
         Try
@@ -303,9 +303,9 @@ Public Class Form1
 
                         ' perform restore from BackUp if we are in Delete mode.
                         If InstallMode = InstModes.Delete Then
-                            Dim ckFileN As String = AircraftPath(i1).Substring(0, AircraftPath(i1).Length - 3) & "BackupXGaugeWizard.cfg"
-                            If Dir(ckFileN, FileAttribute.Normal) <> "" Then
-                                FileCopy(ckFileN, AircraftPath(i1))
+                            Dim backupConfig As String = AircraftPath(i1).Substring(0, AircraftPath(i1).Length - 3) & "BackupXGaugeWizard.cfg"
+                            If Dir(backupConfig, FileAttribute.Normal) <> "" Then
+                                FileCopy(backupConfig, AircraftPath(i1))
                             End If
                         End If
                         '
@@ -586,18 +586,18 @@ Public Class Form1
                                 filecontents.Insert(cockpitnum + 8, "")
                                 ' back up panel.cfg and write the new config
                                 Dim backupXGaugeConfig As String = AircraftPath(i1).Substring(0, AircraftPath(i1).Length - 3) & "BackupXGaugeWizard.cfg"
-                                Dim backupXGaugeConfig2 As String = AircraftPath(i1).Substring(0, AircraftPath(i1).Length - 3) & "XGaugeWizard.cfg"
+                                Dim editedXGaugeConfig As String = AircraftPath(i1).Substring(0, AircraftPath(i1).Length - 3) & "XGaugeWizard.cfg"
                                 Dim filenum2 As Integer = FreeFile()
-                                FileOpen(filenum2, backupXGaugeConfig2, OpenMode.Output, OpenAccess.Write, OpenShare.Shared)
+                                FileOpen(filenum2, editedXGaugeConfig, OpenMode.Output, OpenAccess.Write, OpenShare.Shared)
                                 Dim nextline As String = Nothing
                                 For Each nextline In filecontents
-                                    PrintLine(filenum, nextline)
+                                    PrintLine(filenum2, nextline)
                                 Next
-                                FileClose(filenum)
+                                FileClose(filenum2)
                                 ' The original is copied to the backup before being overwritten,
                                 ' so the backup holds the pre-install content.
                                 FileCopy(AircraftPath(i1), backupXGaugeConfig)
-                                FileCopy(backupXGaugeConfig2, AircraftPath(i1))
+                                FileCopy(editedXGaugeConfig, AircraftPath(i1))
                             End If
 
                             ' Final output messages to user.
@@ -611,7 +611,7 @@ Public Class Form1
                             txt_detail.Text &= vbCrLf
                             txt_detail.Text &= vbCrLf
                             txt_detail.Text &= "Press Finish to quit this program.  You can now access X Gauge within your aircraft!"
-                            Button1.Text = "Finish"
+                            btn_Next.Text = "Finish"
                         End If
 
                         If InstallMode = InstModes.Delete Then
@@ -620,7 +620,7 @@ Public Class Form1
                             txt_detail.Text &= vbCrLf
                             txt_detail.Text &= vbCrLf
                             txt_detail.Text &= "Press Finish to quit this program."
-                            Button1.Text = "Finish"
+                            btn_Next.Text = "Finish"
                         End If
 
                         ' finished !
@@ -636,7 +636,7 @@ Public Class Form1
                     txt_detail.Text &= vbCrLf
                     txt_detail.Text &= vbCrLf
                     txt_detail.Text &= "Press Finish to quit this program."
-                    Button1.Text = "Finish"
+                    btn_Next.Text = "Finish"
                     Return
                 End If
             End If
@@ -647,13 +647,13 @@ Public Class Form1
             txt_detail.Text &= vbCrLf
             txt_detail.Text &= vbCrLf
             txt_detail.Text &= "Press Finish to quit this program."
-            Button1.Text = "Finish"
+            btn_Next.Text = "Finish"
         End Try
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Next.Click
         ' Any page that set this caption ends the wizard on the next click.
-        If Button1.Text = "Finish" Then
+        If btn_Next.Text = "Finish" Then
             Me.Close()
         Else
             ' update form action.
@@ -666,17 +666,17 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Previous.Click
         ' update form action.
         If FormActionCounter > 2 Then
             FormActionCounter = FormActionCounter - 1
         End If
-        Button1.Text = "Next >"
-        RadioButton1.Visible = False
-        RadioButton2.Visible = False
-        RadioButton3.Visible = False
-        ComboBox1.Visible = False
-        Label1.Visible = False
+        btn_Next.Text = "Next >"
+        rb_Append.Visible = False
+        rb_Insert.Visible = False
+        rb_Uninstall.Visible = False
+        cb_WindowNumber.Visible = False
+        lbl_WindowNumber.Visible = False
 
         ' update screen and do work as required.
         Loadit()

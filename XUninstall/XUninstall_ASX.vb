@@ -1,7 +1,7 @@
 Imports Microsoft.Win32
 
 Public Class XUninstall_ASX
-    Private Shared MsgBox As XUninstall_Msg
+    Private Shared progressMsg As XUninstall_Msg
 
     ''' <summary>
     ''' Description: Uninstalls the ASX application
@@ -10,7 +10,7 @@ Public Class XUninstall_ASX
 
         ' The ASX steps use this form first and close it at the end, before the main uninstall
         ' opens its own.
-        MsgBox = New XUninstall_Msg
+        progressMsg = New XUninstall_Msg
 
         ' *** Delete ASX module ***
         XUninstall_Data.FSXPath = XUninstall_Registry_Methods.PopFSXPath()
@@ -57,9 +57,9 @@ Public Class XUninstall_ASX
         DeleteASXFile(XUninstall_Data.FSXPath & "Gauges\", "xgauge.DLL")
 
         ' The form is closed and cleared so the next ASX run starts with a new one.
-        If MsgBox IsNot Nothing Then
-            MsgBox.Close()
-            MsgBox = Nothing
+        If progressMsg IsNot Nothing Then
+            progressMsg.Close()
+            progressMsg = Nothing
         End If
 
     End Sub
@@ -72,14 +72,14 @@ Public Class XUninstall_ASX
 
         ' The form is shown without blocking, and all work runs on this same thread. Refresh
         ' forces it to paint before the panel restore begins.
-        MsgBox.ProgressStyle = False
-        MsgBox.MessageIcon = XUninstall_Msg.eMessageIcon.msgInformation
-        MsgBox.Title = "Removing XGauge Panels!"
-        MsgBox.Message = "Removing Simobjects XGauge Panels"
-        MsgBox.ButtonStyle = XUninstall_Msg.eButtonStyle.None
-        MsgBox.Show()
-        MsgBox.BringToFront()
-        MsgBox.Refresh()
+        progressMsg.ProgressStyle = False
+        progressMsg.MessageIcon = XUninstall_Msg.eMessageIcon.msgInformation
+        progressMsg.Title = "Removing XGauge Panels!"
+        progressMsg.Message = "Removing Simobjects XGauge Panels"
+        progressMsg.ButtonStyle = XUninstall_Msg.eButtonStyle.None
+        progressMsg.Show()
+        progressMsg.BringToFront()
+        progressMsg.Refresh()
 
         ' This only forms a valid path because FSXPath was given a trailing separator above.
         szRoot = XUninstall_Data.FSXPath & "SimObjects\" 'Set Aircraft Root
@@ -120,7 +120,7 @@ Public Class XUninstall_ASX
     ''' </summary>
     Private Shared Sub RestoreRotorcraftPanels(ByVal simobjectsPath As String)
         Dim astrFolders() As String
-        Dim szHold As String
+        Dim stFolderName As String
         Dim nCntr As Int32
         Dim stRootFolder As String
 
@@ -133,9 +133,9 @@ Public Class XUninstall_ASX
             If Not astrFolders Is Nothing Then
 
                 For nCntr = 0 To astrFolders.Length - 1
-                    szHold = astrFolders(nCntr)
+                    stFolderName = astrFolders(nCntr)
                     '*** Restore Panels ***
-                    RestoreDefaultPanel(szHold)
+                    RestoreDefaultPanel(stFolderName)
                 Next
             End If
         End If
@@ -147,7 +147,7 @@ Public Class XUninstall_ASX
     ''' </summary>
     Private Shared Sub RestoreDefaultPanel(ByVal fldrName As String)
         Dim nCntr As Int32
-        Dim bTrue As Boolean
+        Dim restored As Boolean
         Dim strPanelFolders() As String
         Dim xEx As Exception
 
@@ -167,21 +167,21 @@ Public Class XUninstall_ASX
                                 '  This behavior was observed and is why the code was revised as such.
                                 'Copy cfg back to same folder ... overwrite - xgauges cfg
 
-                                MsgBox.lbl_Message.Text = "Removing XGauge panel from " & strPanelFolders(nCntr)
-                                MsgBox.lbl_Message.Refresh()
+                                progressMsg.lbl_Message.Text = "Removing XGauge panel from " & strPanelFolders(nCntr)
+                                progressMsg.lbl_Message.Refresh()
                                 ' panel.cfg is overwritten from the backup. The backup is kept
                                 ' until this copy succeeds.
                                 System.IO.File.Copy(strPanelFolders(nCntr) & "\panel.BackupXGaugeWizard.cfg", strPanelFolders(nCntr) & "\panel.cfg", True)
 
-                                bTrue = True
+                                restored = True
                             Catch xEx
                                 XUninstall_Error_Logging.LogError(strPanelFolders(nCntr) & " panel.cfg restore failed. " + xEx.Message)
-                                bTrue = False
+                                restored = False
                             End Try
 
                             ' Both wizard files are deleted only after a successful restore. After
                             ' a failure the backup stays for a later run.
-                            If bTrue = True Then
+                            If restored = True Then
                                 DeleteASXFile(strPanelFolders(nCntr) & "\", "panel.BackupXGaugeWizard.cfg")
                                 DeleteASXFile(strPanelFolders(nCntr) & "\", "panel.XGaugeWizard.cfg")
                             End If

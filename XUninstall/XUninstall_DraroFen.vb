@@ -1,7 +1,7 @@
 Imports Microsoft.Win32
 
 Class XUninstall_DraroFen
-    Private Shared MsgBox As XUninstall_Msg
+    Private Shared progressMsg As XUninstall_Msg
 
     ''' <summary>
     ''' Description: Uninstalls the designated app
@@ -15,17 +15,17 @@ Class XUninstall_DraroFen
         configureSpecialCases()
 
         '*** Now delete folders ***
-        MsgBox = New XUninstall_Msg
+        progressMsg = New XUninstall_Msg
         ' Folder deletion runs after the special cases, because the ASX case removes a file inside
         ' the DraroFen install tree and reads the paths set above.
         DeleteFolders()
 
         '*** Now delete registry settings ***
-        DeleteReg(MsgBox)
+        DeleteReg(progressMsg)
 
-        If MsgBox IsNot Nothing Then
-            MsgBox.Close()
-            MsgBox = Nothing
+        If progressMsg IsNot Nothing Then
+            progressMsg.Close()
+            progressMsg = Nothing
         End If
 
         ' This check runs after DeleteReg, so this product's registry key is already gone when
@@ -171,13 +171,13 @@ Class XUninstall_DraroFen
     ''' </summary>
     Private Shared Sub DeleteFolders()
 
-        MsgBox.MessageIcon = XUninstall_Msg.eMessageIcon.msgInformation
-        MsgBox.ButtonStyle = XUninstall_Msg.eButtonStyle.None
-        MsgBox.Title = "XUninstall - Processing"
-        MsgBox.Message = "Deleting " & XUninstall_Data.AppName & " folders"
-        MsgBox.Show()
-        MsgBox.BringToFront()
-        MsgBox.Refresh()
+        progressMsg.MessageIcon = XUninstall_Msg.eMessageIcon.msgInformation
+        progressMsg.ButtonStyle = XUninstall_Msg.eButtonStyle.None
+        progressMsg.Title = "XUninstall - Processing"
+        progressMsg.Message = "Deleting " & XUninstall_Data.AppName & " folders"
+        progressMsg.Show()
+        progressMsg.BringToFront()
+        progressMsg.Refresh()
 
         ' The order is local data, roaming data, then install files. Each step logs its own
         ' failure and the next one still runs.
@@ -193,7 +193,7 @@ Class XUninstall_DraroFen
     Private Shared Sub DeleteLocalAppData()
 
         '*** Delete files in this folder ***
-        DeleteFilesFolders(XUninstall_Data.DraroFenLocalAppData, MsgBox, "Deleting " & XUninstall_Data.DraroFenLocalAppData)
+        DeleteFilesFolders(XUninstall_Data.DraroFenLocalAppData, progressMsg, "Deleting " & XUninstall_Data.DraroFenLocalAppData)
         'Check if delete required
         DeleteDraroFenRootFolders(XUninstall_Data.DraroFenLocalAppData)
 
@@ -205,7 +205,7 @@ Class XUninstall_DraroFen
     Private Shared Sub DeleteAppData()
 
         '*** Delete files in this folder ***
-        DeleteFilesFolders(XUninstall_Data.DraroFenAppData, MsgBox, "Deleting " & XUninstall_Data.DraroFenAppData)
+        DeleteFilesFolders(XUninstall_Data.DraroFenAppData, progressMsg, "Deleting " & XUninstall_Data.DraroFenAppData)
         'Check if delete required
         DeleteDraroFenRootFolders(XUninstall_Data.DraroFenAppData)
 
@@ -219,7 +219,7 @@ Class XUninstall_DraroFen
         If XUninstall_Data.AppName <> "ASX" Then
             'All files in this folder can be deleted now
             If Not XUninstall_Data.DraroFenPath Is Nothing Then
-                DeleteFilesFolders(XUninstall_Data.DraroFenPath, MsgBox, "Deleting " & XUninstall_Data.DraroFenPath)
+                DeleteFilesFolders(XUninstall_Data.DraroFenPath, progressMsg, "Deleting " & XUninstall_Data.DraroFenPath)
                 'Check if delete required
                 DeleteDraroFenRootFolders(XUninstall_Data.DraroFenPath)
             Else
@@ -232,12 +232,12 @@ Class XUninstall_DraroFen
     ''' Description: Deletes the specified directory name
     ''' </summary>
     ''' <param name="dirName">Folder name on disk</param>
-    ''' <param name="MsgBox">Message form object to update</param>
+    ''' <param name="progressMsg">Message form object to update</param>
     ''' <param name="Message">Message to display on Message form</param>
-    Private Shared Sub DeleteFilesFolders(ByVal dirName As String, ByVal MsgBox As XUninstall_Msg, ByVal Message As String)
+    Private Shared Sub DeleteFilesFolders(ByVal dirName As String, ByVal progressMsg As XUninstall_Msg, ByVal Message As String)
 
-        MsgBox.lbl_Message.Text = Message
-        MsgBox.lbl_Message.Refresh()
+        progressMsg.lbl_Message.Text = Message
+        progressMsg.lbl_Message.Refresh()
 
         Try
             If System.IO.Directory.Exists(dirName) Then
@@ -296,11 +296,11 @@ Class XUninstall_DraroFen
     ''' <summary>
     ''' Description: Delete the registry settings for app being uninstalled.
     ''' </summary>
-    ''' <param name="MsgBox">Message form object to update</param>
-    Private Shared Sub DeleteReg(ByVal MsgBox As XUninstall_Msg)
+    ''' <param name="progressMsg">Message form object to update</param>
+    Private Shared Sub DeleteReg(ByVal progressMsg As XUninstall_Msg)
 
-        MsgBox.lbl_Message.Text = "Deleting Registry Settings For " & XUninstall_Data.AppName
-        MsgBox.lbl_Message.Refresh()
+        progressMsg.lbl_Message.Text = "Deleting Registry Settings For " & XUninstall_Data.AppName
+        progressMsg.lbl_Message.Refresh()
 
         Dim nKeyCount As Int32
         ' The product key is deleted first. The shared DraroFen key goes only once no subkeys are

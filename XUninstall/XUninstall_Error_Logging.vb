@@ -60,19 +60,19 @@ Public Class XUninstall_Error_Logging
         Dim strLogPath As String
         Dim currentStyle As XUninstall_Msg.eButtonStyle
         Dim currentIcon As XUninstall_Msg.eMessageIcon
-        Dim msgBox As New XUninstall_Msg
+        Dim errorMsg As New XUninstall_Msg
 
         currentIcon = XUninstall_Msg.eMessageIcon.msgError
         currentStyle = XUninstall_Msg.eButtonStyle.OkOnly
         ' This must match the file name LogMessage builds.
         strLogPath = Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & "\" & XUninstall_Data.AppName & "_error_log.txt"
 
-        msgBox.Title = "XUninstall Errors!"
-        msgBox.Message = "There were " & XUninstall_Data.ErrorCount & " errors during attempted removal of some components, see error log here:" & vbCrLf & strLogPath & vbCrLf & "for details, normal uninstall of other components will continue..."
-        msgBox.ButtonStyle = currentStyle
-        msgBox.MessageIcon = currentIcon
+        errorMsg.Title = "XUninstall Errors!"
+        errorMsg.Message = "There were " & XUninstall_Data.ErrorCount & " errors during attempted removal of some components, see error log here:" & vbCrLf & strLogPath & vbCrLf & "for details, normal uninstall of other components will continue..."
+        errorMsg.ButtonStyle = currentStyle
+        errorMsg.MessageIcon = currentIcon
         ' The dialog is modal, so the run waits here until OK is pressed.
-        msgBox.ShowDialog()
+        errorMsg.ShowDialog()
 
     End Sub
 End Class

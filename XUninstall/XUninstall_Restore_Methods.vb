@@ -1,7 +1,7 @@
 Public Class XUninstall_Restore_Methods
 
     'Restore Backup Files
-    Friend Shared Sub RestoreFiles(ByVal location As String, ByVal destination As String, ByVal MsgBox As XUninstall_Msg, Optional ByVal FileTypes As String = Nothing)
+    Friend Shared Sub RestoreFiles(ByVal location As String, ByVal destination As String, ByVal progressMsg As XUninstall_Msg, Optional ByVal FileTypes As String = Nothing)
 
         Dim file As String
         Dim percent As Integer
@@ -14,8 +14,8 @@ Public Class XUninstall_Restore_Methods
         Else
             callingTitle = "Restoring files to FSX"
         End If
-        MsgBox.Message = callingTitle
-        MsgBox.updateProgress(0, callingTitle)
+        progressMsg.Message = callingTitle
+        progressMsg.updateProgress(0, callingTitle)
         Try
             If System.IO.Directory.Exists(location) Then
                 fileStringArray = System.IO.Directory.GetFiles(location)
@@ -35,11 +35,11 @@ Public Class XUninstall_Restore_Methods
                         ' Uses i before the file counts, so 4 files report 0, 25, 50, 75; the 100
                         ' after the loop completes it.
                         percent = i / fileStringArray.Length * 100
-                        MsgBox.updateProgress(percent, callingTitle)
+                        progressMsg.updateProgress(percent, callingTitle)
                     Next
 
                 End If
-                MsgBox.updateProgress(100, callingTitle)
+                progressMsg.updateProgress(100, callingTitle)
             End If
         Catch ex As Exception
             XUninstall_Error_Logging.LogError("File Restore Error: " & ex.Message)

@@ -4,7 +4,7 @@
 Public Class XUninstall_XGraphics
 
     'Variables
-    Private Shared MsgBox As XUninstall_Msg
+    Private Shared progressMsg As XUninstall_Msg
 
     Friend Shared Sub UninstallXGraphicsSpecialCases()
 
@@ -32,8 +32,8 @@ Public Class XUninstall_XGraphics
 
         ' The box is shown modelessly and refreshed, because the copies run on this thread and
         ' would otherwise block it from painting.
-        MsgBox = New XUninstall_Msg
-        With MsgBox
+        progressMsg = New XUninstall_Msg
+        With progressMsg
             .ProgressStyle = True
             .MessageIcon = XUninstall_Msg.eMessageIcon.msgProgress
             .Title = "Restoring Files!"
@@ -44,32 +44,32 @@ Public Class XUninstall_XGraphics
         End With
 
         'Effects
-        XUninstall_Restore_Methods.RestoreFiles(XUninstall_Data.DraroFenBackupFolderLocation & "initial_backup\effects", XUninstall_Data.FSXPath & "Effects", MsgBox, "Effects")
-        XUninstall_Restore_Methods.RestoreFiles(XUninstall_Data.DraroFenBackupFolderLocation & "initial_backup\effects_texture", XUninstall_Data.FSXPath & "Effects\texture", MsgBox, "Effects Texture")
+        XUninstall_Restore_Methods.RestoreFiles(XUninstall_Data.DraroFenBackupFolderLocation & "initial_backup\effects", XUninstall_Data.FSXPath & "Effects", progressMsg, "Effects")
+        XUninstall_Restore_Methods.RestoreFiles(XUninstall_Data.DraroFenBackupFolderLocation & "initial_backup\effects_texture", XUninstall_Data.FSXPath & "Effects\texture", progressMsg, "Effects Texture")
 
         'Scenery World Texture
-        XUninstall_Restore_Methods.RestoreFiles(XUninstall_Data.DraroFenBackupFolderLocation & "initial_backup\scenery_world_texture", XUninstall_Data.FSXPath & "Scenery\World\Texture", MsgBox, "Scenery World Texture")
+        XUninstall_Restore_Methods.RestoreFiles(XUninstall_Data.DraroFenBackupFolderLocation & "initial_backup\scenery_world_texture", XUninstall_Data.FSXPath & "Scenery\World\Texture", progressMsg, "Scenery World Texture")
 
         'Sound
-        XUninstall_Restore_Methods.RestoreFiles(XUninstall_Data.DraroFenBackupFolderLocation & "initial_backup\sounds_precip", XUninstall_Data.FSXPath & "Sound\precip", MsgBox, "Precipitation Sounds")
-        XUninstall_Restore_Methods.RestoreFiles(XUninstall_Data.DraroFenBackupFolderLocation & "initial_backup\sounds_thunder", XUninstall_Data.FSXPath & "Sound\thunder", MsgBox, "Thunder Sounds")
+        XUninstall_Restore_Methods.RestoreFiles(XUninstall_Data.DraroFenBackupFolderLocation & "initial_backup\sounds_precip", XUninstall_Data.FSXPath & "Sound\precip", progressMsg, "Precipitation Sounds")
+        XUninstall_Restore_Methods.RestoreFiles(XUninstall_Data.DraroFenBackupFolderLocation & "initial_backup\sounds_thunder", XUninstall_Data.FSXPath & "Sound\thunder", progressMsg, "Thunder Sounds")
 
         'Texture
-        XUninstall_Restore_Methods.RestoreFiles(XUninstall_Data.DraroFenBackupFolderLocation & "initial_backup\texture", XUninstall_Data.FSXPath & "Texture", MsgBox, "Texture")
+        XUninstall_Restore_Methods.RestoreFiles(XUninstall_Data.DraroFenBackupFolderLocation & "initial_backup\texture", XUninstall_Data.FSXPath & "Texture", progressMsg, "Texture")
 
         ' Clearing the shared field lets DeleteBackups start with its own box.
-        If MsgBox IsNot Nothing Then
-            MsgBox.Close()
-            MsgBox = Nothing
+        If progressMsg IsNot Nothing Then
+            progressMsg.Close()
+            progressMsg = Nothing
         End If
 
     End Sub
     Private Shared Sub DeleteBackups()
 
-        MsgBox = New XUninstall_Msg
+        progressMsg = New XUninstall_Msg
 
         'Show Status
-        With MsgBox
+        With progressMsg
             .ButtonStyle = XUninstall_Msg.eButtonStyle.None
             .MessageIcon = XUninstall_Msg.eMessageIcon.msgInformation
             .Title = "Deleting Texture Backups!"
@@ -88,9 +88,9 @@ Public Class XUninstall_XGraphics
         End Try
 
         'Close the status message
-        If MsgBox IsNot Nothing Then
-            MsgBox.Close()
-            MsgBox = Nothing
+        If progressMsg IsNot Nothing Then
+            progressMsg.Close()
+            progressMsg = Nothing
         End If
 
     End Sub

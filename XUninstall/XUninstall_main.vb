@@ -1,5 +1,5 @@
 Public Class XUninstall_Main
-    Private MsgBox As XUninstall_Msg
+    Private msgWindow As XUninstall_Msg
 
 #Region " Declares, Constructor,  Properties and Methods "
     ''' <summary>

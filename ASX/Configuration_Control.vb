@@ -82,7 +82,7 @@ Partial Public Class Configuration_Control
     Me.ol_MaximumCloudTurbulence.Text = Me.os_MaximumCloudTurbulence.Value.ToString + " %"
 
     Me.os_MinimumCloudIcing.Value = CInt(ASXEngine.ASXOptions.Item("MinimumCloudIcingPercent"))
-    Me.ol_MinimumCloudIcing.Text = CStr(Me.os_MinimumCloudIcing.Value.ToString + " %")
+    Me.ol_MinimumCloudIcing.Text = Me.os_MinimumCloudIcing.Value.ToString + " %"
 
     Me.os_MaximumCloudIcing.Value = CInt(ASXEngine.ASXOptions.Item("MaximumCloudIcingPercent"))
     Me.ol_MaximumCloudIcing.Text = Me.os_MaximumCloudIcing.Value.ToString + " %"
@@ -299,7 +299,7 @@ Partial Public Class Configuration_Control
 
   End Sub
 
-  Private Sub os_MaximumWVisibility_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_MaximumVisibility.ValueChanged
+  Private Sub os_MaximumVisibility_Changed(ByVal sender As Object, ByVal value As Decimal) Handles os_MaximumVisibility.ValueChanged
 
     Me.ol_MaximumVisibility.Text = Me.os_MaximumVisibility.Value.ToString + " SM"
     Reset_Apply()

@@ -29,7 +29,6 @@ Public Class WeatherOutput
                 For j As Integer = 0 To UBound(WorldData.Station.ClosestStations.WithinRange)
 
                     'Lookup return
-                    Wx = New WorldData.Weather.WeatherType
                     Wx = Interpolation.GetInterpolatedWx(WorldData.Station.StationData(WorldData.Station.ClosestStations.WithinRange(j).StationDataIndex).Latitude, WorldData.Station.StationData(WorldData.Station.ClosestStations.WithinRange(j).StationDataIndex).Longitude, 0, False, Nothing, False, False, False)
 
                     ' A three-character ID is padded to four, so "ABC" is sent as "ABCZ".
@@ -76,7 +75,7 @@ Public Class WeatherOutput
             If UBound(WorldData.Station.StationData) >= index Then
 
                 Dim FSXData As String
-                Dim Wx As New WorldData.Weather.WeatherType
+                Dim Wx As WorldData.Weather.WeatherType
 
                 Wx = Interpolation.GetInterpolatedWx(WorldData.Station.StationData(index).Latitude, WorldData.Station.StationData(index).Longitude, 0, True, WorldData.Station.StationData(index).ICAOID, False, False, False)
 
@@ -159,7 +158,7 @@ Public Class WeatherOutput
         If FSIO.Connected Then
             If Not WorldData.Weather.PointData Is Nothing Then
                 If UBound(WorldData.Station.StationData) >= index Then
-                    Dim Wx As New WorldData.Weather.WeatherType
+                    Dim Wx As WorldData.Weather.WeatherType
 
                     Wx = Interpolation.GetInterpolatedWx(WorldData.Station.StationData(index).Latitude, WorldData.Station.StationData(index).Longitude, 0, False, WorldData.Station.StationData(index).ICAOID, False, False, False)
 

@@ -1,7 +1,7 @@
 Option Explicit On
 ''' <summary>
 ''' Converts direction and speed to vector and vice versa with some simple
-'''  shortcut functios as well
+'''  shortcut functions as well
 ''' </summary>
 ''' <remarks></remarks>
 Public Class DirectionFuncs

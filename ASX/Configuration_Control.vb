@@ -1,6 +1,3 @@
-Imports XEngine_Interface
-Imports WeatherObservation
-Imports Vatsim_Downloader
 Imports ZalneNorControls
 Imports Utility
 

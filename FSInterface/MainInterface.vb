@@ -327,10 +327,10 @@ Public Class MainInterface
                 fsaltitude = CSng(aircraft.altitude)
                 fssimonground = aircraft.simonground
                 fsweight = CSng(aircraft.weight)
-                fsday = CInt(aircraft.simdatetime_day)
-                fsmonth = CInt(aircraft.simdatetime_month)
-                fsyear = CInt(aircraft.simdatetime_year)
-                fstime = CInt(aircraft.simdatetime_time)
+                fsday = aircraft.simdatetime_day
+                fsmonth = aircraft.simdatetime_month
+                fsyear = aircraft.simdatetime_year
+                fstime = aircraft.simdatetime_time
                 fsairspeed = aircraft.airspeedtrue
                 fsvelocity = aircraft.velocity
                 fsATCID = aircraft.ATCID.ToString()

@@ -651,7 +651,7 @@ Public Class WizardForm
         End Try
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Next.Click
+    Private Sub btn_Next_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Next.Click
         ' Any page that set this caption ends the wizard on the next click.
         If btn_Next.Text = "Finish" Then
             Me.Close()
@@ -666,7 +666,7 @@ Public Class WizardForm
         End If
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Previous.Click
+    Private Sub btn_Previous_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Previous.Click
         ' update form action.
         If FormActionCounter > 2 Then
             FormActionCounter = FormActionCounter - 1
